@@ -1,0 +1,56 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblEntryType As System.Windows.Forms.Label
+    Friend WithEvents btnViewLogEntries As System.Windows.Forms.Button
+    Friend WithEvents rchEventLogOutput As System.Windows.Forms.RichTextBox
+    Friend WithEvents lstEntryType As System.Windows.Forms.ListBox
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnGlobalOpenPorts As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnAuthorizedApps As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnAuto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnListFWServiceProps As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnICMPSettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnRemSettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnDisableFW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnEnableFirewall As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnFileAndPrinter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnRemoteAdmin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnDefaultFireWall As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalEntryCount As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader16 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents SearchForUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EndToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnStopMonitoring As System.Windows.Forms.Button
+    Friend WithEvents Manufacturer As System.Windows.Forms.TabPage
+    Friend WithEvents ManufacturerDataSet As CMAoD_2009.ManufacturerDataSet
+    Friend WithEvents NMACBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents NMACTableAdapter As CMAoD_2009.ManufacturerDataSetTableAdapters.nMACTableAdapter
+    Friend WithEvents TableAdapterManager As CMAoD_2009.ManufacturerDataSetTableAdapters.TableAdapterManager
+    Friend WithEvents NMACBindingNavigator As System.Windows.Forms.BindingNavigator
+    Friend WithEvents HerstellerTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MACTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents txtIdentifiy As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents InfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScanNetwork As System.Windows.Forms.TabPage
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+End Class
