@@ -1,15 +1,90 @@
+Imports Microsoft.Win32
+
+' Start (jobs 1-4, 10): licence ini, host licence registration, activation dialog, main window.
+<Collection("Registry")>
 Public Class StartTests
+    Private Const COEML As String = "HKEY_LOCAL_MACHINE\SOFTWARE\LANVITRO IT-Solutions\COEML"
+    ' The program's company and product, as its own My.Application.Info gives them.
+    Private ReadOnly Company As String = GetType(MainForm).Assembly.GetCustomAttributes(GetType(Reflection.AssemblyCompanyAttribute), False)(0).Company
+    Private ReadOnly Product As String = GetType(MainForm).Assembly.GetCustomAttributes(GetType(Reflection.AssemblyProductAttribute), False)(0).Product
+
     <Fact>
     Public Sub LicenceIniKeepsAcceptanceUntilTheDialogWritesIt()
         Dim pfad As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString, "main.ini")
         Dim ini As New clsINI
         ini.Pfad = pfad
         Assert.Equal("0", ini.WertLesen("LIC", "Accepted", "0", 1024))
-        ini.WertSchreiben("LIC", "Accepted", "1")
-        ini.WertSchreiben("LIC", "Other", "x")
-        Assert.Equal("1", ini.WertLesen("LIC", "Accepted", "0", 1024))
         ini.WertSchreiben("LIC", "Accepted", "0")
+        ini.WertSchreiben("LIC", "Other", "x")
+        ini.WertSchreiben("Second", "Accepted", "5")
+        ini.WertSchreiben("lic", "other", "y")
         Assert.Equal("0", ini.WertLesen("lic", "accepted", "5", 1024))
-        Assert.Equal(3, File.ReadAllLines(pfad).Length)
+        Assert.Equal("y", ini.WertLesen("LIC", "Other", "", 1024))
+        Assert.Equal("5", ini.WertLesen("Second", "Accepted", "", 1024))
+        Assert.Equal(5, File.ReadAllLines(pfad).Length)
+    End Sub
+
+    <Fact>
+    Public Sub ShippedIniHasTheLicenceNotAccepted()
+        Dim ini As New clsINI
+        ini.Pfad = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PreRequisites", "PDB", "main.ini")
+        Assert.Equal("0", ini.WertLesen("LIC", "Accepted", "missing", 1024))
+    End Sub
+
+    <Fact>
+    Public Sub NewLic2HostRegistersOnlyAHostWithoutLicence()
+        Dim key As String = "Software\" & Company & "\" & Product & "\IParameter"
+        Registry.LocalMachine.DeleteSubKeyTree(key, False)
+        Dim reg As New ClassReg
+        reg.NewLic2Host()
+        Dim serial As New clsSerial
+        Assert.Equal("DEMO", serial.ReadSerial(Product))
+        Dim firstStart As String = serial.ReadFirstStart(Product)
+        Assert.NotEqual("", firstStart)
+        Registry.LocalMachine.OpenSubKey(key, True).SetValue("FS", "01.01.2009")
+        reg.NewLic2Host()
+        Assert.Equal("01.01.2009", serial.ReadFirstStart(Product))
+    End Sub
+
+    <Fact>
+    Public Sub ActivationOkWritesTheChosenOption()
+        Using frm As New Firewallfrm
+            frm.txtEML.Text = "user@example.org"
+            frm.Show()
+            frm.OK_Button.PerformClick()
+        End Using
+        Assert.Equal(1, Registry.GetValue(COEML, "ApplianceSet", Nothing))
+        Assert.Equal(0, Registry.GetValue(COEML, "ApplianceUsed", Nothing))
+        Assert.Equal("user@example.org", Registry.GetValue(COEML, "EML", Nothing))
+        Using frm As New Firewallfrm
+            frm.Show()
+            frm.RBBMitFirewal.Checked = True
+            frm.OK_Button.PerformClick()
+        End Using
+        Assert.Equal(1, Registry.GetValue(COEML, "ApplianceUsed", Nothing))
+        Assert.Equal(1, Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\OBSATIA\CMAOD08\R", "SMPT", Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub MainWindowOpensFilledAndSavesItsPlaceOnClose()
+        Dim key As String = "SOFTWARE\" & Company & "\" & Product & "\MainForm"
+        Registry.LocalMachine.CreateSubKey(key).SetValue("Width", 901)
+        Dim frm As New MainForm
+        frm.Show()
+        Application.DoEvents()
+        Assert.Equal(901, frm.Width)
+        Assert.False(frm.Label8.Visible)
+        Assert.True(frm.networkInterfacesCombo.Items.Count > 0)
+        Assert.Equal(0, frm.networkInterfacesCombo.SelectedIndex)
+        Assert.Contains(frm.lvAdaptersPobs.Items.Cast(Of ListViewItem), Function(i) i.Text = "127.0.0.1" AndAlso i.Checked)
+        Assert.NotEqual("-", frm.networkAvailabilityTextLabel.Text)
+        frm.Width = 944
+        frm.InfoToolStripMenuItem.PerformClick()
+        Dim info As frmInfo = Application.OpenForms.OfType(Of frmInfo).Last
+        Assert.Contains(GetType(MainForm).Assembly.GetName.Version.ToString, info.txtInfo.Text)
+        info.Close()
+        frm.btnEnd.PerformClick()
+        Assert.True(frm.IsDisposed)
+        Assert.Equal(944, Registry.LocalMachine.OpenSubKey(key).GetValue("Width"))
     End Sub
 End Class
