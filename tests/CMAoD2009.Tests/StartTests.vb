@@ -1,7 +1,9 @@
 Imports Microsoft.Win32
 
+' Forms and Mono's registry are shared by all tests: they run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Start (jobs 1-4, 10): licence ini, host licence registration, activation dialog, main window.
-<Collection("Registry")>
 Public Class StartTests
     Private Const COEML As String = "HKEY_LOCAL_MACHINE\SOFTWARE\LANVITRO IT-Solutions\COEML"
     ' The program's company and product, as its own My.Application.Info gives them.
