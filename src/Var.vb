@@ -73,8 +73,6 @@ Public Class clsIsoStorage
                         Select Case xmlReader.Name
                             Case "Data"
                                 Result = xmlReader.ReadString
-                            Case Else
-                                Return Nothing
                         End Select
                     Loop
                     xmlReader.Close()
