@@ -97,14 +97,16 @@ Public Class HelperTests
 
     <Fact>
     Public Sub GetMacAnswersFromTheArpTable()
-        Dim netns As Boolean = Not File.ReadAllLines("/proc/net/arp").Skip(1).Any(Function(l) (Convert.ToInt32(l.Split(" "c).Where(Function(s) s <> "")(2), 16) And 2) <> 0)
+        ' The complete entries of the ARP table: address, type, flags (0x2: complete), MAC, mask, device.
+        Dim complete = Function() File.ReadAllLines("/proc/net/arp").Skip(1).Select(Function(l) l.Split(" "c).Where(Function(s) s <> "").ToArray).Where(Function(f) (Convert.ToInt32(f(2), 16) And 2) <> 0)
+        Dim netns As Boolean = Not complete().Any
         If netns Then
             ' No complete entry: a host in a network namespace of our own, reached once so that the table holds it.
             Shell("sh -c ""ip netns add cmaodarp; ip link add vcmaod0 type veth peer name vcmaod1 netns cmaodarp; ip addr add 10.77.12.1/24 dev vcmaod0; ip link set vcmaod0 up; ip -n cmaodarp addr add 10.77.12.2/24 dev vcmaod1; ip -n cmaodarp link set vcmaod1 up""", AppWinStyle.Hide, True)
             Dim reply As New System.Net.NetworkInformation.Ping
             reply.Send("10.77.12.2", 3000)
         End If
-        Dim entry() As String = File.ReadAllLines("/proc/net/arp").Skip(1).Select(Function(l) l.Split(" "c).Where(Function(s) s <> "").ToArray).First(Function(f) (Convert.ToInt32(f(2), 16) And 2) <> 0)
+        Dim entry() As String = complete().First
         Dim gm As New GetMac With {.Seperator = ":"}
         Assert.Equal(entry(3), gm.GetMACStringHex(gm.GetMacAddress(entry(0))))
         ' An address that the table does not hold gives six zero bytes.
