@@ -4,7 +4,7 @@
 ' StandardProfile and \DomainProfile:
 '   AuthorizedApplications\List   value <path>       = "path:scope:enabled:name"
 '   GloballyOpenPorts\List        value <port:proto> = "port:proto:scope:enabled:name"
-'   Services\<name>               values Enabled (1 or 0) and RemoteAddresses (the scope)
+'   Services\List                 value <name>       = "scope:enabled:name"
 ' where scope is "*", "LocalSubnet" or a list of addresses, and enabled is "Enabled" or "Disabled".
 Imports System.Runtime.InteropServices
 Imports Microsoft.Win32
@@ -42,14 +42,11 @@ Public Class FirewallProfile
     Public ReadOnly Property AuthorizedApplications() As List(Of FirewallRule)
         Get
             Dim rules As New List(Of FirewallRule)
-            Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(profileKey & "AuthorizedApplications\List")
-                If key Is Nothing Then Return rules
-                For Each path As String In key.GetValueNames
-                    ' The path (with its drive's colon) is the value's name; scope, enabled and name follow it.
-                    Dim fields As String() = key.GetValue(path).ToString.Substring(path.Length + 1).Split(New Char() {":"c}, 3)
-                    rules.Add(New FirewallRule(fields(2), fields(0), fields(1) = "Enabled") With {.ProcessImageFileName = path})
-                Next
-            End Using
+            For Each entry As KeyValuePair(Of String, String) In ReadList("AuthorizedApplications")
+                ' The path (with its drive's colon) is the value's name; scope, enabled and name follow it.
+                Dim fields As String() = entry.Value.Substring(entry.Key.Length + 1).Split(New Char() {":"c}, 3)
+                rules.Add(New FirewallRule(fields(2), fields(0), fields(1) = "Enabled") With {.ProcessImageFileName = entry.Key})
+            Next
             Return rules
         End Get
     End Property
@@ -57,14 +54,11 @@ Public Class FirewallProfile
     Public ReadOnly Property GloballyOpenPorts() As List(Of FirewallRule)
         Get
             Dim rules As New List(Of FirewallRule)
-            Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(profileKey & "GloballyOpenPorts\List")
-                If key Is Nothing Then Return rules
-                For Each portName As String In key.GetValueNames
-                    Dim fields As String() = key.GetValue(portName).ToString.Split(New Char() {":"c}, 5)
-                    ' Protocol as NET_FW_IP_PROTOCOL: 6 TCP, 17 UDP.
-                    rules.Add(New FirewallRule(fields(4), fields(2), fields(3) = "Enabled") With {.Port = CInt(fields(0)), .Protocol = IIf(fields(1).ToUpper = "UDP", 17, 6)})
-                Next
-            End Using
+            For Each entry As KeyValuePair(Of String, String) In ReadList("GloballyOpenPorts")
+                Dim fields As String() = entry.Value.Split(New Char() {":"c}, 5)
+                ' Protocol as NET_FW_IP_PROTOCOL: 6 TCP, 17 UDP.
+                rules.Add(New FirewallRule(fields(4), fields(2), fields(3) = "Enabled") With {.Port = CInt(fields(0)), .Protocol = IIf(fields(1).ToUpper = "UDP", 17, 6)})
+            Next
             Return rules
         End Get
     End Property
@@ -72,17 +66,24 @@ Public Class FirewallProfile
     Public ReadOnly Property Services() As List(Of FirewallRule)
         Get
             Dim rules As New List(Of FirewallRule)
-            Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(profileKey & "Services")
-                If key Is Nothing Then Return rules
-                For Each serviceName As String In key.GetSubKeyNames
-                    Using service As RegistryKey = key.OpenSubKey(serviceName)
-                        rules.Add(New FirewallRule(serviceName, service.GetValue("RemoteAddresses", "*").ToString, CInt(service.GetValue("Enabled", 0)) = 1))
-                    End Using
-                Next
-            End Using
+            For Each entry As KeyValuePair(Of String, String) In ReadList("Services")
+                Dim fields As String() = entry.Value.Split(New Char() {":"c}, 3)
+                rules.Add(New FirewallRule(fields(2), fields(0), fields(1) = "Enabled"))
+            Next
             Return rules
         End Get
     End Property
+
+    ' The values of the profile's <listName>\List key (name and data), none where the key is missing.
+    Private Function ReadList(ByVal listName As String) As Dictionary(Of String, String)
+        ReadList = New Dictionary(Of String, String)
+        Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(profileKey & listName & "\List")
+            If key Is Nothing Then Exit Function
+            For Each valueName As String In key.GetValueNames
+                ReadList.Add(valueName, key.GetValue(valueName).ToString)
+            Next
+        End Using
+    End Function
 End Class
 
 ''' <summary>An authorized application, open port or service, with the members of INetFwAuthorizedApplication,
