@@ -363,6 +363,15 @@ Partial Public Class MainForm
 #End Region
 
     Private Sub lvCapturedPackets_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvCapturedPackets.SelectedIndexChanged
-
+        ' The chosen packet's ports are named in the background.
+        Try
+            If lvCapturedPackets.SelectedItems.Count = 0 Then Exit Sub
+            Dim Packet As GetTcpIpPackets = lvCapturedPackets.SelectedItems(0).Tag
+            bgwSource.WorkerReportsProgress = True
+            bgwDestination.WorkerReportsProgress = True
+            If Not bgwSource.IsBusy Then bgwSource.RunWorkerAsync(Packet.SourcePort)
+            If Not bgwDestination.IsBusy Then bgwDestination.RunWorkerAsync(Packet.DestinationPort)
+        Catch ex As Exception
+        End Try
     End Sub
 End Class
