@@ -61,7 +61,7 @@ Partial Public Class MainForm
                 If Packet.Source = Monitor.IP.ToString Then BytesSent += Packet.TotalLength
                 If Packet.Destination = Monitor.IP.ToString Then BytesReceived += Packet.TotalLength
             End SyncLock
-            Me.BeginInvoke(New AddPacket(AddressOf ShowPacket), lstItem, PacketCount, iPacketsSize)
+            Me.BeginInvoke(New AddPacket(AddressOf ShowPacket), lstItem, PacketCount, CDbl(iPacketsSize))
         Catch ex As Exception
         End Try
     End Sub
