@@ -4,8 +4,8 @@ Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
     Dim IPNotToBeMonitored As String = String.Empty
-    Dim BytesSent As Long = 0
-    Dim BytesReceived As Long = 0
+    Dim MonitoredBytesSent As Long = 0
+    Dim MonitoredBytesReceived As Long = 0
 
     ''' <summary>
     ''' Opening the Monitor tab starts one monitor per checked address of lvAdaptersPobs, unless
@@ -58,8 +58,8 @@ Partial Public Class MainForm
                 interceptedPackets.Add(Packet)
                 PacketCount = interceptedPackets.Count
                 iPacketsSize += Packet.TotalLength
-                If Packet.Source = Monitor.IP.ToString Then BytesSent += Packet.TotalLength
-                If Packet.Destination = Monitor.IP.ToString Then BytesReceived += Packet.TotalLength
+                If Packet.Source = Monitor.IP.ToString Then MonitoredBytesSent += Packet.TotalLength
+                If Packet.Destination = Monitor.IP.ToString Then MonitoredBytesReceived += Packet.TotalLength
             End SyncLock
             Me.BeginInvoke(New AddPacket(AddressOf ShowPacket), lstItem, PacketCount, CDbl(iPacketsSize))
         Catch ex As Exception
@@ -70,8 +70,8 @@ Partial Public Class MainForm
         Try
             lvCapturedPackets.Items.Add(lstItem)
             StatusLabelPOBS.Text = PacketCount & " packets, " & Format(PacketSize / 1024, "0.00") & " KB"
-            bytesSentTextLabel1.Text = BytesSent.ToString
-            bytesReceivedTextLabel1.Text = BytesReceived.ToString
+            bytesSentTextLabel1.Text = MonitoredBytesSent.ToString
+            bytesReceivedTextLabel1.Text = MonitoredBytesReceived.ToString
         Catch ex As Exception
         End Try
     End Sub
