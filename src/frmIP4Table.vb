@@ -170,7 +170,7 @@ Public Class frmIP4Table
         Dim Ctr As Integer
         For Ctr = 0 To ListView1.Columns.Count - 1
             ' Every column from index 0 is sent the same request, with -2 as the width value.
-            CMAoD08.API.SendMessage(ListView1.Handle, Integer.MinValue, Ctr, -2)
+            CMAoD08.API.SendMessage(ListView1.Handle, CMAoD08.ListViewMsg.LVM_SETCOLUMNWIDTH, Ctr, CMAoD08.ListViewMsg.LVSCW_AUTOSIZE_USEHEADER)
         Next Ctr
     End Function
 End Class
