@@ -159,7 +159,7 @@ Partial Public Class MainForm
             Me.Cursor = Cursors.Default
             MessageBox.Show("IP-Address renewed", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
-            Me.Cursor = Cursors.AppStarting
+            Me.Cursor = Cursors.Default
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         Try

@@ -53,13 +53,15 @@ Partial Public Class MainForm
     End Function
 
     ''' <summary>
-    ''' Remembers the chosen adapter (lv2i), shows its address from the list and the driver facts of
-    ''' its adapter key.
+    ''' Remembers the chosen adapter (lv2i), enables Set new MAC and Restore Default for it, and shows
+    ''' its address from the list and the driver facts of its adapter key.
     ''' </summary>
     Private Sub ListView1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.Click, ListView1.SelectedIndexChanged
         Dim adapterKey As Hashtable
         Try
             lv2i = ListView1.SelectedItems(0).Text
+            btnChangeMAC.Enabled = True
+            btnDefault.Enabled = True
             label_mactext.Text = ListView1.SelectedItems(0).SubItems(1).Text
             adapterKey = My.Application.GetLMRegistryLocalMachine(MAC32.AdapterKey(lv2i))
             If adapterKey Is Nothing Then adapterKey = New Hashtable
