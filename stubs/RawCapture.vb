@@ -4,18 +4,27 @@
 ' IP header included, of their protocol. This nested class is found inside MonitorSelectedAdapters
 ' before System.Net.Sockets.Socket, so the monitor's own file stays as on Windows.
 ' Unlike receive-all, it sees only packets addressed to the bound address (on 127.0.0.1 that is
-' both ends of the traffic).
+' both ends of the traffic). Mono's Windows Forms wakes its X11 message loop through a TCP connection
+' on 127.0.0.1 that Windows does not have; its packets are left out, or every packet shown would wake
+' the loop and bring another one.
 Imports System.Net
 Imports System.Net.Sockets
 
 Partial Public Class MonitorSelectedAdapters
     Private Class Socket
         Private ReadOnly mSockets As New List(Of Global.System.Net.Sockets.Socket)
+        Private ReadOnly mWakePorts As New List(Of Integer)
 
         Public Sub New(ByVal Family As AddressFamily, ByVal Type As SocketType, ByVal Protocol As ProtocolType)
             For Each p As ProtocolType In New ProtocolType() {ProtocolType.Tcp, ProtocolType.Udp, ProtocolType.Icmp}
                 mSockets.Add(New Global.System.Net.Sockets.Socket(Family, Type, p))
             Next
+            Try
+                Dim wake As Global.System.Net.Sockets.Socket = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("wake", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+                mWakePorts.Add(CType(wake.LocalEndPoint, IPEndPoint).Port)
+                mWakePorts.Add(CType(wake.RemoteEndPoint, IPEndPoint).Port)
+            Catch ex As Exception
+            End Try
         End Sub
 
         Public Sub Bind(ByVal LocalEP As EndPoint)
@@ -38,7 +47,11 @@ Partial Public Class MonitorSelectedAdapters
             Do
                 Dim ready As New List(Of Global.System.Net.Sockets.Socket)(mSockets)
                 Global.System.Net.Sockets.Socket.Select(ready, Nothing, Nothing, 200000)
-                If ready.Count > 0 Then Return ready(0).Receive(Buffer)
+                If ready.Count > 0 Then
+                    Dim length As Integer = ready(0).Receive(Buffer)
+                    Dim ihl As Integer = (Buffer(0) And 15) * 4
+                    If Buffer(9) <> 6 OrElse Not mWakePorts.Contains(Buffer(ihl) * 256 + Buffer(ihl + 1)) OrElse Not mWakePorts.Contains(Buffer(ihl + 2) * 256 + Buffer(ihl + 3)) Then Return length
+                End If
             Loop
         End Function
 
