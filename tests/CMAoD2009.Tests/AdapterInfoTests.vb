@@ -57,7 +57,7 @@ Public Class AdapterInfoTests
     End Function
 
     ' The texts of the message boxes that action shows; each is answered with OK.
-    Private Shared Function Messages(ByVal action As Action) As List(Of String)
+    Friend Shared Function Messages(ByVal action As Action) As List(Of String)
         Dim shown As New List(Of String)
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick, Sub()
