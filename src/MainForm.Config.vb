@@ -6,10 +6,12 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' The chosen interface's addresses with their types, its DNS suffix, counters, speed, status
-    ''' and multicast support. ReportNetworkAddressChanged calls it again when an address changes.
+    ''' and multicast support, read anew each time. ReportNetworkAddressChanged calls it again when
+    ''' an address changes.
     ''' </summary>
     Private Sub networkInterfacesCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles networkInterfacesCombo.SelectedIndexChanged
         Try
+            vsNetworkInterfaces = NetworkInterface.GetAllNetworkInterfaces()
             vsCurrentInterface = vsNetworkInterfaces(networkInterfacesCombo.SelectedIndex)
         Catch ex As Exception
             Exit Sub
@@ -47,7 +49,11 @@ Partial Public Class MainForm
         Try
             speedText.Text = vsCurrentInterface.Speed.ToString("N0") & " bit/s"
             operationalStatusText.Text = vsCurrentInterface.OperationalStatus.ToString
-            supportsMulticastText.Text = IIf(vsCurrentInterface.SupportsMulticast, "Yes", "No")
+            If vsCurrentInterface.SupportsMulticast = True Then
+                supportsMulticastText.Text = "Yes"
+            Else
+                supportsMulticastText.Text = "No"
+            End If
         Catch ex As Exception
         End Try
     End Sub

@@ -57,6 +57,12 @@ Public Class ConfigTests
             Dim other As Integer = IIf(frm.networkInterfacesCombo.SelectedIndex = 0, 1, 0)
             frm.networkInterfacesCombo.SelectedIndex = other
             Assert.DoesNotContain("127.0.0.1=Unicast", Rows(frm.addressInfoListView))
+
+            ' An address added since Load shows when the interface is chosen again.
+            Shell("ip addr add 127.0.0.77/8 dev lo", AppWinStyle.Hide, True)
+            frm.networkInterfacesCombo.SelectedIndex = frm.networkInterfacesCombo.Items.IndexOf("lo")
+            Shell("ip addr del 127.0.0.77/8 dev lo", AppWinStyle.Hide, True)
+            Assert.Contains("127.0.0.77=Unicast", Rows(frm.addressInfoListView))
         End Using
     End Sub
 
