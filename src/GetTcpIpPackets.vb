@@ -55,7 +55,11 @@ Public Class GetTcpIpPackets
             Dim count As Integer = Math.Min(16, Data.Length - i)
             raw.Append(i.ToString("X4")).Append("  ").Append(BitConverter.ToString(Data, i, count).Replace("-", " ").PadRight(49))
             For j As Integer = i To i + count - 1
-                raw.Append(If(Data(j) >= 32 AndAlso Data(j) < 127, ChrW(Data(j)), "."c))
+                If Data(j) >= 32 AndAlso Data(j) < 127 Then
+                    raw.Append(ChrW(Data(j)))
+                Else
+                    raw.Append("."c)
+                End If
             Next
             raw.AppendLine()
         Next

@@ -7,6 +7,8 @@ Partial Public Class MainForm
     Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Adapter list in the background: IP-enabled adapters only while cbIPEnabled is checked.
         Try
+            bgwListNic.WorkerReportsProgress = True
+            bgwListAllNic.WorkerReportsProgress = True
             If cbIPEnabled.Checked = True Then
                 bgwListNic.RunWorkerAsync()
             Else
@@ -72,7 +74,7 @@ Partial Public Class MainForm
 
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
-            btnStopMonitoring_Click(sender, e)
+            btnStopMonitoring.PerformClick()
         Catch ex As Exception
         End Try
 

@@ -16,8 +16,8 @@ Partial Public Class MainForm
     Public Function FillAdaptersInfos() As String
         Return WmiInstancesText("Win32_NetworkAdapter", "Available Network Adapters", _
             New String() {"Name:" & vbTab & vbTab & vbTab, "Connection ID:" & vbTab & vbTab, "Adapter Type:" & vbTab & vbTab, "MAC Address:" & vbTab & vbTab, _
-                          "Enabled:" & vbTab & vbTab & vbTab, "Physical Adapter:" & vbTab & vbTab, "Service Name:" & vbTab & vbTab, "GUID:" & vbTab & vbTab & vbTab, "Device ID:" & vbTab & vbTab}, _
-            New String() {"Name", "NetConnectionID", "AdapterType", "MACAddress", "NetEnabled", "PhysicalAdapter", "ServiceName", "GUID", "DeviceID"})
+                          "Enabled:" & vbTab & vbTab & vbTab, "Physical Adapter:" & vbTab & vbTab, "Service Name:" & vbTab & vbTab, "Device ID:" & vbTab & vbTab}, _
+            New String() {"Name", "NetConnectionID", "AdapterType", "MACAddress", "NetEnabled", "PhysicalAdapter", "ServiceName", "DeviceID"})
     End Function
 
     ''' <summary>
@@ -74,11 +74,10 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' FillNetworkAdapters and FillAllNetworkAdapters add to ListView1 themselves, so the workers
-    ''' hand the fill to the form's thread through ProgressChanged.
+    ''' hand the fill to the form's thread through ProgressChanged (Load lets them report).
     ''' </summary>
     Private Sub bgwListNic_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwListNic.DoWork, bgwListAllNic.DoWork
         Try
-            DirectCast(sender, System.ComponentModel.BackgroundWorker).WorkerReportsProgress = True
             DirectCast(sender, System.ComponentModel.BackgroundWorker).ReportProgress(0)
         Catch ex As Exception
         End Try
@@ -103,10 +102,6 @@ Partial Public Class MainForm
     Private Sub btnChangeMAC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeMAC.Click
         Dim newMAC As String = MAC32.MacDigits(mac_text.Text)
 
-        If lv2i = "" Then
-            MessageBox.Show("Please choose an adapter in the list", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
         If newMAC Is Nothing Then
             MessageBox.Show("Please enter a MAC address of 12 hex digits (e.g. 00:11:22:33:44:55)", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
@@ -115,9 +110,9 @@ Partial Public Class MainForm
         Try
             Cursor = Cursors.AppStarting
             ' The driver takes the NetworkAddress value of its adapter key when it starts.
-            Using adapterKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(MAC32.AdapterKey(lv2i), True)
-                adapterKey.SetValue("NetworkAddress", newMAC)
-            End Using
+            Dim adapterKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(MAC32.AdapterKey(lv2i), True)
+            adapterKey.SetValue("NetworkAddress", newMAC)
+            adapterKey.Close()
             RestartAdapter(lv2i)
             Me.Cursor = Cursors.Default
         Catch ex As Exception

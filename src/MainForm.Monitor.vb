@@ -79,7 +79,11 @@ Partial Public Class MainForm
     Private Sub IPNotToBeMonitoredToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IPNotToBeMonitoredToolStripMenuItem.Click
         Try
             IPNotToBeMonitored = InputBox("Packets from or to this IP address are not monitored:", "IP not to be monitored", IPNotToBeMonitored).Trim
-            IP2I.Text = If(IPNotToBeMonitored = String.Empty, "-", IPNotToBeMonitored)
+            If IPNotToBeMonitored = String.Empty Then
+                IP2I.Text = "-"
+            Else
+                IP2I.Text = IPNotToBeMonitored
+            End If
         Catch ex As Exception
         End Try
     End Sub
@@ -93,19 +97,35 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub bgwSource_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwSource.DoWork
-        bgwSource.ReportProgress(100, New clsGetPorts().IdentPort(e.Argument))
+        Try
+            Dim port_src As clsGetPorts
+            port_src = New clsGetPorts
+            bgwSource.ReportProgress(100, port_src.IdentPort(e.Argument))
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub bgwSource_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwSource.ProgressChanged
-        LabelSourcePortObs.Text = e.UserState
+        Try
+            LabelSourcePortObs.Text = e.UserState
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub bgwDestination_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwDestination.DoWork
-        bgwDestination.ReportProgress(100, New clsGetPorts().IdentPort(e.Argument))
+        Try
+            Dim port_dst As clsGetPorts
+            port_dst = New clsGetPorts
+            bgwDestination.ReportProgress(100, port_dst.IdentPort(e.Argument))
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub bgwDestination_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwDestination.ProgressChanged
-        labelDestinationPortObs.Text = e.UserState
+        Try
+            labelDestinationPortObs.Text = e.UserState
+        Catch ex As Exception
+        End Try
     End Sub
 
     ''' <summary>
@@ -113,12 +133,18 @@ Partial Public Class MainForm
     ''' setting applied when the tab opens.
     ''' </summary>
     Private Sub cbExternalInformation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbExternalInformation.Click
-        My.Settings.DisplayExternalPortInformation = cbExternalInformation.Checked
+        Try
+            My.Settings.DisplayExternalPortInformation = cbExternalInformation.Checked
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub cbExternalInformation_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbExternalInformation.CheckedChanged
-        LinkLabelExtInfosSource.Enabled = cbExternalInformation.Checked
-        LabelExtInfosDestinationPorts.Enabled = cbExternalInformation.Checked
+        Try
+            LinkLabelExtInfosSource.Enabled = cbExternalInformation.Checked
+            LabelExtInfosDestinationPorts.Enabled = cbExternalInformation.Checked
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub LinkLabelExtInfosSource_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelExtInfosSource.LinkClicked
@@ -136,8 +162,13 @@ Partial Public Class MainForm
         Try
             If lvCapturedPackets.SelectedItems.Count = 0 Then Exit Sub
             Dim Packet As GetTcpIpPackets = lvCapturedPackets.SelectedItems(0).Tag
-            Dim url As String = If(Packet.Protocol = Protocol.UDP, My.Settings.PortInformationUDP, My.Settings.PortInformation)
-            Process.Start(url & If(SourcePort, Packet.SourcePort, Packet.DestinationPort))
+            Dim url As String = My.Settings.PortInformation
+            If Packet.Protocol = Protocol.UDP Then url = My.Settings.PortInformationUDP
+            If SourcePort = True Then
+                Process.Start(url & Packet.SourcePort)
+            Else
+                Process.Start(url & Packet.DestinationPort)
+            End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -6,7 +6,7 @@ Namespace ManufacturerDataSetTableAdapters
     Public Class nMACTableAdapter
         Inherits System.ComponentModel.Component
 
-        Public Property ClearBeforeFill As Boolean
+        Public ClearBeforeFill As Boolean
         Friend FileName As String = My.Application.Info.DirectoryPath & "\Databases\Manufacturer.xml"
 
         Public Function Fill(ByVal dataTable As ManufacturerDataSet.nMACDataTable) As Integer
@@ -30,9 +30,9 @@ Namespace ManufacturerDataSetTableAdapters
     Public Class TableAdapterManager
         Inherits System.ComponentModel.Component
 
-        Public Property BackupDataSetBeforeUpdate As Boolean
-        Public Property nMACTableAdapter As nMACTableAdapter
-        Public Property UpdateOrder As UpdateOrderOption
+        Public BackupDataSetBeforeUpdate As Boolean
+        Public nMACTableAdapter As nMACTableAdapter
+        Public UpdateOrder As UpdateOrderOption
 
         Public Enum UpdateOrderOption
             InsertUpdateDelete = 0

@@ -1,7 +1,7 @@
 ' Stand-in for the Windows Firewall's COM object "HNetCfg.FwMgr" (CreateObject in frmListAutoAppFW and
 ' MainForm.Firewall.vb), which Mono does not have. It reads the policy where Windows XP kept it, in the
 ' registry under HKLM\SYSTEM\CurrentControlSet\Services\SharedAccess\Parameters\FirewallPolicy\
-' StandardProfile and \DomainProfile:
+' StandardProfile:
 '   AuthorizedApplications\List   value <path>       = "path:scope:enabled:name"
 '   GloballyOpenPorts\List        value <port:proto> = "port:proto:scope:enabled:name"
 '   Services\List                 value <name>       = "scope:enabled:name"
@@ -26,9 +26,9 @@ Public Class FirewallPolicy
         End Get
     End Property
 
-    ''' <summary>0 is the domain profile, 1 the standard profile (NET_FW_PROFILE_TYPE).</summary>
+    ''' <summary>1 is the standard profile (NET_FW_PROFILE_TYPE), the one its caller asks for.</summary>
     Public Function GetProfileByType(ByVal profileType As Integer) As FirewallProfile
-        Return New FirewallProfile(IIf(profileType = 0, "DomainProfile", "StandardProfile"))
+        Return New FirewallProfile("StandardProfile")
     End Function
 End Class
 

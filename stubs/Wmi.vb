@@ -15,8 +15,6 @@ Imports System.Dynamic
 Imports System.IO
 Imports System.Net
 Imports System.Net.NetworkInformation
-Imports System.Security.Cryptography
-Imports System.Text
 Imports System.Text.RegularExpressions
 Imports Microsoft.Win32
 
@@ -186,7 +184,6 @@ Friend NotInheritable Class WmiMachine
         Dim index As Integer = IfIndex(ni.Name)
         Dim uevent As String = "/sys/class/net/" & ni.Name & "/device/uevent"
         Dim driver As String = If(File.Exists(uevent), Regex.Match(File.ReadAllText(uevent), "DRIVER=(\S+)").Groups(1).Value, Nothing)
-        Dim guid As String = New Guid(MD5.Create.ComputeHash(Encoding.UTF8.GetBytes(ni.Name))).ToString("B").ToUpper
         Dim key As String = ClassKey & index.ToString("D4")
         Dim ipv4 = ipProperties.UnicastAddresses.Where(Function(a) a.Address.AddressFamily = Sockets.AddressFamily.InterNetwork).ToArray
         Dim gateways = Routes().Where(Function(r) r(0) = ni.Name AndAlso r(1) = "0.0.0.0" AndAlso r(2) <> "0.0.0.0").ToArray
@@ -203,7 +200,6 @@ Friend NotInheritable Class WmiMachine
                     adapterKey.SetValue("DriverDesc", ni.Description)
                     adapterKey.SetValue("DriverVersion", File.ReadAllText(If(File.Exists("/sys/module/" & driver & "/version"), "/sys/module/" & driver & "/version", "/proc/sys/kernel/osrelease")).Trim)
                     adapterKey.SetValue("ProviderName", File.ReadAllText("/proc/sys/kernel/ostype").Trim)
-                    adapterKey.SetValue("NetCfgInstanceId", guid)
                 End If
             End Using
         Catch ex As Exception
@@ -220,8 +216,6 @@ Friend NotInheritable Class WmiMachine
 
         instance("Caption") = "[" & index.ToString("D8") & "] " & ni.Description
         instance("Description") = ni.Description
-        instance("Index") = CUInt(index)
-        instance("InterfaceIndex") = CUInt(index)
         instance("MACAddress") = mac
         instance("ServiceName") = driver
         If className = "Win32_NetworkAdapter" Then
@@ -231,9 +225,7 @@ Friend NotInheritable Class WmiMachine
             instance("NetEnabled") = Not isDisabled
             instance("AdapterType") = If(ni.NetworkInterfaceType = NetworkInterfaceType.Ethernet, "Ethernet 802.3", Nothing)
             instance("PhysicalAdapter") = driver IsNot Nothing
-            instance("GUID") = guid
         Else
-            instance("SettingID") = guid
             instance("DHCPEnabled") = ipProperties.GetIPv4Properties.IsDhcpEnabled
             instance("IPEnabled") = ipv4.Length > 0 AndAlso Not isDisabled
             If instance("IPEnabled") Then

@@ -14,13 +14,14 @@ Namespace Global.CMAoD_CLSE
         ''' Nothing when there is none.
         ''' </summary>
         Public Shared Function AdapterKey(ByVal Adapter As String) As String
-            Using classKey As RegistryKey = Registry.LocalMachine.OpenSubKey(AdapterClassKey)
-                For Each subKeyName As String In classKey.GetSubKeyNames()
-                    If CStr(Registry.GetValue("HKEY_LOCAL_MACHINE\" & AdapterClassKey & "\" & subKeyName, "DriverDesc", Nothing)) = Adapter Then
-                        Return AdapterClassKey & "\" & subKeyName
-                    End If
-                Next
-            End Using
+            Dim classKey As RegistryKey = Registry.LocalMachine.OpenSubKey(AdapterClassKey)
+            For Each subKeyName As String In classKey.GetSubKeyNames()
+                If CStr(Registry.GetValue("HKEY_LOCAL_MACHINE\" & AdapterClassKey & "\" & subKeyName, "DriverDesc", Nothing)) = Adapter Then
+                    classKey.Close()
+                    Return AdapterClassKey & "\" & subKeyName
+                End If
+            Next
+            classKey.Close()
             Return Nothing
         End Function
 

@@ -6,34 +6,22 @@ Namespace Global.CMAoD_CLSE
     ''' Reads and writes values of an INI file ([Section], Key=Value lines), in managed code.
     ''' </summary>
     Public Class clsINI
-        Private _Pfad As String = String.Empty
-
-        Public Property Pfad() As String
-            Get
-                Return _Pfad
-            End Get
-            Set(ByVal value As String)
-                _Pfad = value
-            End Set
-        End Property
+        Public Pfad As String = String.Empty
 
         ''' <summary>
         ''' Gives the value of Key in Section, or Standard when the file, section or key is missing.
-        ''' The value is cut to BufferSize - 1 characters, as the profile calls do.
         ''' </summary>
         Public Function WertLesen(ByVal Sektion As String, ByVal Key As String, ByVal Standard As String, ByVal BufferSize As Integer) As String
             Try
-                If Not File.Exists(_Pfad) Then Return Standard
+                If Not File.Exists(Pfad) Then Return Standard
                 Dim inSection As Boolean = False
-                For Each line As String In File.ReadAllLines(_Pfad, Encoding.Default)
+                For Each line As String In File.ReadAllLines(Pfad, Encoding.Default)
                     Dim t As String = line.Trim
                     If t.StartsWith("[") AndAlso t.EndsWith("]") Then
                         inSection = String.Equals(t.Substring(1, t.Length - 2).Trim, Sektion, StringComparison.OrdinalIgnoreCase)
                     ElseIf inSection AndAlso t.Contains("=") Then
                         If String.Equals(t.Substring(0, t.IndexOf("=")).Trim, Key, StringComparison.OrdinalIgnoreCase) Then
-                            Dim Wert As String = t.Substring(t.IndexOf("=") + 1).Trim
-                            If BufferSize > 0 AndAlso Wert.Length > BufferSize - 1 Then Wert = Wert.Substring(0, BufferSize - 1)
-                            Return Wert
+                            Return t.Substring(t.IndexOf("=") + 1).Trim
                         End If
                     End If
                 Next
@@ -49,10 +37,10 @@ Namespace Global.CMAoD_CLSE
         Public Function WertSchreiben(ByVal Sektion As String, ByVal Key As String, ByVal Wert As String) As Boolean
             Try
                 Dim lines As New List(Of String)
-                If File.Exists(_Pfad) Then
-                    lines.AddRange(File.ReadAllLines(_Pfad, Encoding.Default))
-                ElseIf Path.GetDirectoryName(_Pfad) <> "" Then
-                    Directory.CreateDirectory(Path.GetDirectoryName(_Pfad))
+                If File.Exists(Pfad) Then
+                    lines.AddRange(File.ReadAllLines(Pfad, Encoding.Default))
+                ElseIf Path.GetDirectoryName(Pfad) <> "" Then
+                    Directory.CreateDirectory(Path.GetDirectoryName(Pfad))
                 End If
                 Dim sectionLine As Integer = -1
                 Dim insertAt As Integer = lines.Count
@@ -64,7 +52,7 @@ Namespace Global.CMAoD_CLSE
                     ElseIf sectionLine >= 0 AndAlso t.Contains("=") Then
                         If String.Equals(t.Substring(0, t.IndexOf("=")).Trim, Key, StringComparison.OrdinalIgnoreCase) Then
                             lines(i) = Key & "=" & Wert
-                            File.WriteAllLines(_Pfad, lines.ToArray, Encoding.Default)
+                            File.WriteAllLines(Pfad, lines.ToArray, Encoding.Default)
                             Return True
                         End If
                     End If
@@ -75,7 +63,7 @@ Namespace Global.CMAoD_CLSE
                     insertAt = lines.Count
                 End If
                 lines.Insert(insertAt, Key & "=" & Wert)
-                File.WriteAllLines(_Pfad, lines.ToArray, Encoding.Default)
+                File.WriteAllLines(Pfad, lines.ToArray, Encoding.Default)
                 Return True
             Catch ex As Exception
                 Return False
