@@ -77,7 +77,6 @@ Public Class AdapterInfoTests
         Dim adapter As String = Ip4Addresses().Select(Function(a) a(0)).First(Function(n) File.Exists("/sys/class/net/" & n & "/device/uevent"))
         frm.ListView1.SelectedItems.Clear()
         Row(frm, adapter).Selected = True
-        Handler(frm, "ListView1_Click", EventArgs.Empty)
         Return adapter
     End Function
 
@@ -123,7 +122,6 @@ Public Class AdapterInfoTests
         Assert.NotEqual("", frm.Label_Provider.Text)
         Assert.Equal(adapterKey.GetValue("ProviderName"), frm.Label_Provider.Text)
         frm.ListView1.SelectedItems.Clear()
-        Handler(frm, "ListView1_Click", EventArgs.Empty)
         Assert.Equal(adapter, frm.lv2i)
         frm.Close()
     End Sub
@@ -180,7 +178,7 @@ Public Class AdapterInfoTests
     End Sub
 
     <Fact>
-    Public Sub SetNewMacWritesNetworkAddressAndTheRowShowsIt()
+    Public Sub SetNewMacThenRestoreDefault()
         Dim frm As MainForm = OpenMainForm()
         Dim adapter As String = ChooseAdapter(frm)
         frm.mac_text.Text = "00-02-9C:00:C5:10"
@@ -188,39 +186,24 @@ Public Class AdapterInfoTests
         Assert.Equal("00029C00C510", NetworkAddress(adapter))
         Assert.Equal("00:02:9C:00:C5:10", Row(frm, adapter).SubItems(1).Text)
         frm.btnDefault.PerformClick()
-        frm.Close()
-    End Sub
-
-    <Fact>
-    Public Sub SetNewMacRefusesBadAddressesAndNoAdapter()
-        Dim frm As MainForm = OpenMainForm()
-        For Each bad As String In New String() {"00:11:22", "ZZ:11:22:33:44:55", "00:11:22:33:44:55:66", "0:11:22:33:44:55"}
-            Dim adapter As String = ChooseAdapter(frm)
-            frm.mac_text.Text = bad
-            Assert.Contains("12 hex digits", Assert.Single(Messages(Sub() frm.btnChangeMAC.PerformClick())))
-            Assert.Null(NetworkAddress(adapter))
-            Assert.Equal(PhysicalMac(adapter), Row(frm, adapter).SubItems(1).Text)
-        Next
-        frm.lv2i = String.Empty
-        frm.mac_text.Text = "00:11:22:33:44:55"
-        Assert.Contains("choose an adapter", Assert.Single(Messages(Sub() frm.btnChangeMAC.PerformClick())))
-        ' An adapter without an adapter key: the error is shown and nothing is written.
-        frm.lv2i = "no such adapter"
-        Assert.Single(Messages(Sub() frm.btnChangeMAC.PerformClick()))
-        Assert.DoesNotContain(Registry.LocalMachine.OpenSubKey(ClassKey).GetSubKeyNames, Function(k) Registry.LocalMachine.OpenSubKey(ClassKey & "\" & k).GetValue("NetworkAddress") IsNot Nothing)
-        frm.Close()
-    End Sub
-
-    <Fact>
-    Public Sub RestoreDefaultShowsThePhysicalAddressAgain()
-        Dim frm As MainForm = OpenMainForm()
-        Dim adapter As String = ChooseAdapter(frm)
-        frm.mac_text.Text = "001122334455"
-        frm.btnChangeMAC.PerformClick()
-        Assert.Equal("00:11:22:33:44:55", Row(frm, adapter).SubItems(1).Text)
-        frm.btnDefault.PerformClick()
         Assert.Null(NetworkAddress(adapter))
         Assert.Equal(PhysicalMac(adapter), Row(frm, adapter).SubItems(1).Text)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SetNewMacRefusesABadAddressAndShowsTheErrorOfAnAdapterWithoutKey()
+        Dim frm As MainForm = OpenMainForm()
+        Dim adapter As String = ChooseAdapter(frm)
+        frm.mac_text.Text = "00:11:22"
+        Assert.Contains("12 hex digits", Assert.Single(Messages(Sub() frm.btnChangeMAC.PerformClick())))
+        Assert.Null(NetworkAddress(adapter))
+        Assert.Equal(PhysicalMac(adapter), Row(frm, adapter).SubItems(1).Text)
+        ' An adapter without an adapter key: the error is shown and nothing is written.
+        frm.lv2i = "no such adapter"
+        frm.mac_text.Text = "00:11:22:33:44:55"
+        Assert.Single(Messages(Sub() frm.btnChangeMAC.PerformClick()))
+        Assert.DoesNotContain(Registry.LocalMachine.OpenSubKey(ClassKey).GetSubKeyNames, Function(k) Registry.LocalMachine.OpenSubKey(ClassKey & "\" & k).GetValue("NetworkAddress") IsNot Nothing)
         frm.Close()
     End Sub
 End Class

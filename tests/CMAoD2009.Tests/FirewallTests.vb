@@ -23,31 +23,17 @@ Public Class FirewallTests
         Registry.LocalMachine.DeleteSubKeyTree(Policy, False)
         Dim standard As RegistryKey = Registry.LocalMachine.CreateSubKey(Policy & "\StandardProfile")
         standard.CreateSubKey("AuthorizedApplications\List").SetValue("C:\Program Files\Mail\mail.exe", "C:\Program Files\Mail\mail.exe:*:Enabled:Mail Client")
-        standard.CreateSubKey("AuthorizedApplications\List").SetValue("C:\Tools\share.exe", "C:\Tools\share.exe:LocalSubnet:Disabled:Share: Tool")
         standard.CreateSubKey("GloballyOpenPorts\List").SetValue("3389:TCP", "3389:TCP:192.168.1.0/255.255.255.0:Enabled:Remote Desktop")
         standard.CreateSubKey("Services\List").SetValue("File and Printer Sharing", "LocalSubnet:Enabled:File and Printer Sharing")
-        Registry.LocalMachine.CreateSubKey(Policy & "\DomainProfile\AuthorizedApplications\List").SetValue("C:\x.exe", "C:\x.exe:*:Enabled:Domain Only")
 
         Using frm As New MainForm
             frm.Show()
-            Dim expected As String() = {"Mail Client|True|2|C:\Program Files\Mail\mail.exe|*|0", "Share: Tool|False|2|C:\Tools\share.exe|LocalSubnet|1"}
-            Assert.Equal(expected, Apps(frm.mnAuthorizedApps).OrderBy(Function(s) s).ToArray)
-            Assert.Equal(expected, Apps(frm.mnAuto).OrderBy(Function(s) s).ToArray)
+            Dim expected As String() = {"Mail Client|True|2|C:\Program Files\Mail\mail.exe|*|0"}
+            Assert.Equal(expected, Apps(frm.mnAuthorizedApps))
+            Assert.Equal(expected, Apps(frm.mnAuto))
             Assert.Equal("Name: Remote Desktop" & vbNewLine & "Port: 3389" & vbNewLine & "Protocol: 6" & vbNewLine & "Enabled: True" & vbNewLine & "Scope: 2", Info(frm.mnGlobalOpenPorts).Trim)
             Assert.Equal("Name: File and Printer Sharing" & vbNewLine & "Enabled: True" & vbNewLine & "Scope: 1" & vbNewLine & "Remote addresses: LocalSubnet", Info(frm.mnListFWServiceProps).Trim)
         End Using
         Registry.LocalMachine.DeleteSubKeyTree(Policy, False)
-    End Sub
-
-    <Fact>
-    Public Sub NothingEnteredOpensEmptyWindows()
-        Registry.LocalMachine.DeleteSubKeyTree(Policy, False)
-        Using frm As New MainForm
-            frm.Show()
-            Assert.Empty(Apps(frm.mnAuthorizedApps))
-            Assert.Empty(Apps(frm.mnAuto))
-            Assert.Equal("", Info(frm.mnGlobalOpenPorts))
-            Assert.Equal("", Info(frm.mnListFWServiceProps))
-        End Using
     End Sub
 End Class

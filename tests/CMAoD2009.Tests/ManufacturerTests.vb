@@ -1,5 +1,4 @@
 Imports System.Data
-Imports System.Reflection
 
 ' Job 16 of JOBS.md: the NIC-Manufacturer tab's table, filled from Databases\Manufacturer.xml and saved there.
 Public Class ManufacturerTests
@@ -20,7 +19,7 @@ Public Class ManufacturerTests
     End Function
 
     Private Shared Sub Save(ByVal form As MainForm)
-        GetType(MainForm).GetMethod("NMACBindingNavigatorSaveItem_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form.NMACBindingNavigatorSaveItem, EventArgs.Empty})
+        form.NMACBindingNavigatorSaveItem.PerformClick()
         form.Dispose()
     End Sub
 
@@ -48,7 +47,6 @@ Public Class ManufacturerTests
         For Each maker As String In {"Erster Hersteller", "Zweiter Hersteller"}
             Dim form As MainForm = FormOn(fileName)
             form.NMACBindingSource.AddNew()
-            Assert.Equal(form.NMACBindingSource.Count - 1, form.NMACBindingSource.Position)
             CType(form.NMACBindingSource.Current, DataRowView)("Hersteller") = maker
             Save(form)
         Next

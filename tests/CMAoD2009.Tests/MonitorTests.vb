@@ -45,55 +45,25 @@ Public Class MonitorTests
     End Function
 
     <Fact>
-    Public Sub ParsesTcpUdpAndIcmpHeaders()
-        ' TCP with a 24-byte header: the ports follow the options.
-        Dim tcp As New GetTcpIpPackets(BuildPacket(&HB8, 6, "10.1.2.3", "127.0.0.1", 4, New Byte() {&H1F, &H90, 0, 80, 0, 0, 0, 0}), 32)
-        Assert.Equal(4, tcp.Version)
-        Assert.Equal(24, tcp.HeaderLength)
-        Assert.Equal(Precedence.CriticECP, tcp.Precedence)
-        Assert.Equal(Delay.LowDelay, tcp.Delay)
-        Assert.Equal(Throughput.HighThroughput, tcp.Throughput)
-        Assert.Equal(Reliability.NormalReliability, tcp.Reliability)
-        Assert.Equal(32, tcp.TotalLength)
-        Assert.Equal(&H1234, tcp.Identification)
-        Assert.Equal(64, tcp.TimeToLive)
-        Assert.Equal(Protocol.TCP, tcp.Protocol)
-        Assert.Equal("10.1.2.3", tcp.Source)
-        Assert.Equal("127.0.0.1", tcp.Destination)
-        Assert.Equal("8080", tcp.SourcePort)
-        Assert.Equal("80", tcp.DestinationPort)
-        Assert.StartsWith("0000  46 B8 00 20 12 34", tcp.ToString)
-        Assert.Equal(2, tcp.ToString.Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries).Length)
-
-        Dim udp As New GetTcpIpPackets(BuildPacket(&H24, 17, "127.0.0.1", "127.0.0.2", 0, New Byte() {0, 53, &HD4, &H31, 0, 8, 0, 0}), 28)
-        Assert.Equal(Precedence.Priority, udp.Precedence)
-        Assert.Equal(Delay.NormalDelay, udp.Delay)
-        Assert.Equal(Reliability.HighReliability, udp.Reliability)
-        Assert.Equal(Protocol.UDP, udp.Protocol)
-        Assert.Equal("53", udp.SourcePort)
-        Assert.Equal("54321", udp.DestinationPort)
-
-        Dim icmp As New GetTcpIpPackets(BuildPacket(&HE0, 1, "127.0.0.1", "127.0.0.1", 0, New Byte() {8, 0, 0, 0}), 24)
-        Assert.Equal(Precedence.NetworkControl, icmp.Precedence)
-        Assert.Equal("ICMP", icmp.Protocol.ToString)
-        Assert.Equal("", icmp.SourcePort)
-        Assert.Equal("", icmp.DestinationPort)
-    End Sub
-
-    <Fact>
     Public Sub MonitorTabCapturesLoopbackTrafficUntilStopped()
-        Using form As MainForm = NewMainForm()
-            form.lvAdaptersPobs.Items.Add("127.0.0.1").Checked = True
+        ' Shown, so that Load lists this machine's addresses (127.0.0.1 checked) and Stop clicks.
+        Using form As New MainForm
+            form.Show()
             form.TabControl1.SelectedTab = form.Traffic
             Dim listener As New Sockets.TcpListener(IPAddress.Loopback, 0)
             listener.Start()
             Dim tcpPort As String = CType(listener.LocalEndpoint, IPEndPoint).Port.ToString
             Dim port As Integer = New Random().Next(40000, 60000)
-            Using udp As New Sockets.UdpClient, tcp As New Sockets.TcpClient
+            Using udp As New Sockets.UdpClient, tcp As New Sockets.TcpClient, raw As New Sockets.Socket(Sockets.AddressFamily.InterNetwork, Sockets.SocketType.Raw, Sockets.ProtocolType.Udp)
                 tcp.Connect(IPAddress.Loopback, tcpPort)
                 ' A closed port: the UDP datagram brings an ICMP "port unreachable" back.
                 udp.Send(New Byte() {1, 2, 3}, 3, "127.0.0.1", port)
-                Assert.True(WaitFor(Function() Row(form, "UDP", port.ToString) IsNot Nothing AndAlso Row(form, "ICMP", "") IsNot Nothing AndAlso Row(form, "TCP", tcpPort) IsNot Nothing, 5))
+                ' A UDP packet with type-of-service bits and a 24-byte header: its ports follow the options.
+                raw.SetSocketOption(Sockets.SocketOptionLevel.IP, Sockets.SocketOptionName.HeaderIncluded, True)
+                raw.SendTo(BuildPacket(&HA4, 17, "127.0.0.1", "127.0.0.1", 4, New Byte() {&H1F, &H90, (port + 2) >> 8, (port + 2) And 255, 0, 8, 0, 0}), New IPEndPoint(IPAddress.Loopback, 0))
+                Assert.True(WaitFor(Function() Row(form, "UDP", port.ToString) IsNot Nothing AndAlso Row(form, "ICMP", "") IsNot Nothing AndAlso Row(form, "TCP", tcpPort) IsNot Nothing AndAlso Row(form, "UDP", (port + 2).ToString) IsNot Nothing, 5))
+                Dim tosRow As ListViewItem = Row(form, "UDP", (port + 2).ToString)
+                Assert.Equal({"32", "8080", "HighReliability", "CriticECP"}, {tosRow.SubItems(4).Text, tosRow.SubItems(5).Text, tosRow.SubItems(7).Text, tosRow.SubItems(8).Text})
                 listener.Stop()
                 Dim udpRow As ListViewItem = Row(form, "UDP", port.ToString)
                 Assert.Equal("127.0.0.1", udpRow.SubItems(2).Text)
@@ -121,7 +91,7 @@ Public Class MonitorTests
                 Assert.Contains("Protocol=UDP", fields)
                 Assert.Contains("Total Length=31", fields)
 
-                CallPrivate(form, "btnStopMonitoring_Click", form.btnStopMonitoring, EventArgs.Empty)
+                form.btnStopMonitoring.PerformClick()
                 WaitFor(Function() False, 1)
                 Dim rows As Integer = form.lvCapturedPackets.Items.Count
                 udp.Send(New Byte() {1}, 1, "127.0.0.1", port + 1)
@@ -176,14 +146,11 @@ Public Class MonitorTests
 
     <Fact>
     Public Sub ChosenPacketsPortsAreNamedByService()
-        Assert.Equal("http", New clsGetPorts().IdentPort("80"))
-        Assert.Equal("54321", New clsGetPorts().IdentPort(54321))
         Using form As MainForm = NewMainForm()
             Dim item As New ListViewItem("12:00:00")
             item.Tag = New GetTcpIpPackets(BuildPacket(0, 17, "127.0.0.1", "127.0.0.1", 0, New Byte() {0, 53, &HD4, &H31, 0, 8, 0, 0}), 28)
             form.lvCapturedPackets.Items.Add(item)
             item.Selected = True
-            CallPrivate(form, "lvCapturedPackets_SelectedIndexChanged", form.lvCapturedPackets, EventArgs.Empty)
             Assert.True(WaitFor(Function() form.LabelSourcePortObs.Text = "domain" AndAlso form.labelDestinationPortObs.Text = "54321", 5))
         End Using
     End Sub

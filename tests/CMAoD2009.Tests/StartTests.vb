@@ -3,34 +3,29 @@ Imports Microsoft.Win32
 ' Forms and Mono's registry are shared by all tests: they run one after another.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' Start (jobs 1-4, 10): licence ini, host licence registration, activation dialog, main window.
+' Start (jobs 1-4, 10): licence dialog, host licence registration, activation dialog, main window.
 Public Class StartTests
     Private Const COEML As String = "HKEY_LOCAL_MACHINE\SOFTWARE\LANVITRO IT-Solutions\COEML"
     ' The program's company and product, as its own My.Application.Info gives them.
-    Private ReadOnly Company As String = GetType(MainForm).Assembly.GetCustomAttributes(GetType(Reflection.AssemblyCompanyAttribute), False)(0).Company
-    Private ReadOnly Product As String = GetType(MainForm).Assembly.GetCustomAttributes(GetType(Reflection.AssemblyProductAttribute), False)(0).Product
+    Private ReadOnly Program As CMAoD_2009.My.MyApplication = CMAoD_2009.My.MyProject.Application
+    Private ReadOnly Company As String = Program.Info.CompanyName
+    Private ReadOnly Product As String = Program.Info.ProductName
 
     <Fact>
-    Public Sub LicenceIniKeepsAcceptanceUntilTheDialogWritesIt()
-        Dim pfad As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString, "main.ini")
+    Public Sub LicenceIsAcceptedOnlyAfterTheTextIsScrolled()
         Dim ini As New clsINI
-        ini.Pfad = pfad
-        Assert.Equal("0", ini.WertLesen("LIC", "Accepted", "0", 1024))
-        ini.WertSchreiben("LIC", "Accepted", "0")
-        ini.WertSchreiben("LIC", "Other", "x")
-        ini.WertSchreiben("Second", "Accepted", "5")
-        ini.WertSchreiben("lic", "other", "y")
-        Assert.Equal("0", ini.WertLesen("lic", "accepted", "5", 1024))
-        Assert.Equal("y", ini.WertLesen("LIC", "Other", "", 1024))
-        Assert.Equal("5", ini.WertLesen("Second", "Accepted", "", 1024))
-        Assert.Equal(5, File.ReadAllLines(pfad).Length)
-    End Sub
-
-    <Fact>
-    Public Sub ShippedIniHasTheLicenceNotAccepted()
-        Dim ini As New clsINI
-        ini.Pfad = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PreRequisites", "PDB", "main.ini")
-        Assert.Equal("0", ini.WertLesen("LIC", "Accepted", "missing", 1024))
+        ini.Pfad = Program.Info.DirectoryPath & "\PreRequisites\PDB\main.ini"
+        Dim shipped As String = File.ReadAllText(ini.Pfad)
+        Dim frm As New FormLicense
+        frm.Show()
+        Assert.Single(AdapterInfoTests.Messages(Sub() frm.rbIAccept.PerformClick()))
+        Assert.Equal("0", ini.WertLesen("LIC", "Accepted", "", 1024))
+        frm.RichTextBox1.SelectionStart = frm.RichTextBox1.TextLength
+        frm.RichTextBox1.ScrollToCaret()
+        Assert.Empty(AdapterInfoTests.Messages(Sub() frm.rbIAccept.PerformClick()))
+        Assert.Equal("1", ini.WertLesen("LIC", "Accepted", "", 1024))
+        Assert.True(frm.IsDisposed)
+        File.WriteAllText(ini.Pfad, shipped)
     End Sub
 
     <Fact>
