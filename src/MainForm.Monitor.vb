@@ -96,11 +96,14 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub bgwSource_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwSource.DoWork
+    ''' <summary>
+    ''' Names the port that lvCapturedPackets_SelectedIndexChanged hands to either worker.
+    ''' </summary>
+    Private Sub bgwSource_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwSource.DoWork, bgwDestination.DoWork
         Try
-            Dim port_src As clsGetPorts
-            port_src = New clsGetPorts
-            bgwSource.ReportProgress(100, port_src.IdentPort(e.Argument))
+            Dim port As clsGetPorts
+            port = New clsGetPorts
+            DirectCast(sender, System.ComponentModel.BackgroundWorker).ReportProgress(100, port.IdentPort(e.Argument))
         Catch ex As Exception
         End Try
     End Sub
@@ -108,15 +111,6 @@ Partial Public Class MainForm
     Private Sub bgwSource_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwSource.ProgressChanged
         Try
             LabelSourcePortObs.Text = e.UserState
-        Catch ex As Exception
-        End Try
-    End Sub
-
-    Private Sub bgwDestination_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwDestination.DoWork
-        Try
-            Dim port_dst As clsGetPorts
-            port_dst = New clsGetPorts
-            bgwDestination.ReportProgress(100, port_dst.IdentPort(e.Argument))
         Catch ex As Exception
         End Try
     End Sub
