@@ -41,7 +41,7 @@ Public Class FormSettings
     Public Sub New(ByVal registryPath As String, ByVal formName As String)
         _RegPath = registryPath
         _FormName = formName
-        Key = Registry.LocalMachine.CreateSubKey(registryPath & Me.FormName)
+        Key = Registry.CurrentUser.CreateSubKey(registryPath & Me.FormName)
     End Sub
 
     ''' <summary>
@@ -53,10 +53,13 @@ Public Class FormSettings
         Try
             Dim count As Decimal = CDec(Key.GetValue("Count", 0))
             Dim newCount As Decimal = count + 1
-            Key.SetValue("Height", form.Height)
-            Key.SetValue("Width", form.Width)
-            Key.SetValue("Left", form.Left)
-            Key.SetValue("Top", form.Top)
+            ' A minimized form keeps its place in RestoreBounds.
+            Dim bounds As Rectangle = form.Bounds
+            If form.WindowState = FormWindowState.Minimized Then bounds = form.RestoreBounds
+            Key.SetValue("Height", bounds.Height)
+            Key.SetValue("Width", bounds.Width)
+            Key.SetValue("Left", bounds.Left)
+            Key.SetValue("Top", bounds.Top)
             Key.SetValue("Count", newCount)
         Catch ex As Exception
         End Try

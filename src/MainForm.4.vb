@@ -127,11 +127,12 @@ Partial Public Class MainForm
                 Itemcard.ReleaseDHCPLease()
             Next
 
-            ' Shown only when no call threw. Any error is swallowed without a message.
+            ' Shown only when no call threw. An error is shown instead.
             MessageBox.Show("IP-Address released", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         ' Kept in its own Try so the list is refreshed even when the release failed.
@@ -216,8 +217,8 @@ Partial Public Class MainForm
             strAdapterDescription = ObjMgt("Caption").ToString.Substring(11)
             If strAdapterDescription = Adapter Then
                 ' IPAddress is an array, so every address of the adapter ends up in one string
-                ' with "." between entries.
-                strReturn = Join(ObjMgt("IPAddress"), ".")
+                ' with " / " between entries.
+                strReturn = Join(ObjMgt("IPAddress"), " / ")
             End If
         Next ObjMgt
 
@@ -238,7 +239,7 @@ Partial Public Class MainForm
         For Each ObjMgt In colUEnum
             strAdapterDescription = ObjMgt("Caption").ToString.Substring(11)
             If strAdapterDescription = Adapter Then
-                strReturn = Join(ObjMgt("IPSubnet"), ".")
+                strReturn = Join(ObjMgt("IPSubnet"), " / ")
             End If
         Next ObjMgt
 

@@ -130,7 +130,7 @@ Partial Public Class MainForm
             AdapterTemp = objMO("Caption").ToString.Substring(11)
 
             If AdapterTemp = Adapter Then
-                result = Join(objMO("DNSDomain"), ", ")
+                result = objMO("DNSDomain")
             End If
         Next
 
@@ -165,9 +165,8 @@ Partial Public Class MainForm
 
 
         Catch ex As Exception
-            ' Errors become Nothing rather than an exception, so the caller's Catch for this value
-            ' never runs and the cell gets no text.
-            Return Nothing
+            ' Errors become "n.a." rather than an exception, as the caller's Catch would give.
+            Return "n.a."
         End Try
     End Function
     ''' <summary>

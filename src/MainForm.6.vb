@@ -169,7 +169,7 @@ Partial Public Class MainForm
                     adapter_info = adapter_info & vbNewLine
 
                     Try
-                        adapter_info = adapter_info & "Gateway Cost Metric:" & vbTab & vbTab & Join(mc_instance("GatewayCostMetric"), " / ").ToString & vbNewLine
+                        adapter_info = adapter_info & "Gateway Cost Metric:" & vbTab & vbTab & String.Join(" / ", CType(mc_instance("GatewayCostMetric"), IEnumerable).Cast(Of Object)) & vbNewLine
                     Catch ex As Exception
                     End Try
 

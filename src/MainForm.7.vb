@@ -74,6 +74,16 @@ Partial Public Class MainForm
             MessageBox.Show("Please remove leading 0", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
+        ' A field that is not a number, or a timeout that does not fit in a Short, is refused
+        ' before anything is disabled.
+        If Not IsNumeric(txtIP1.Text) Or Not IsNumeric(txtIP2.Text) Or Not IsNumeric(txtIP3.Text) Then
+            MessageBox.Show("Please enter an IP-Address", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+        If Not Short.TryParse(txtPingTimeOut.Text, Nothing) Then
+            MessageBox.Show("Please check Ping Timeout (max. 32767 ms)", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         ' Each octet is checked on its own against 255.
         If (CInt(txtIP1.Text) > 255) Then
             MessageBox.Show("Please check IP-Address (Value > 255)", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -108,6 +118,9 @@ Partial Public Class MainForm
                 ' still finishes.
                 If _Stop = True Then
                     bgwSCAN.CancelAsync()
+                    ' Reset here, where no ping is running, not in Stop while the worker reads them.
+                    CurrentCount = 0
+                    IpRangeStart = String.Empty
                     Exit Try
                 End If
                 pbPing.Visible = True
@@ -144,8 +157,6 @@ Partial Public Class MainForm
         'stopping the ip scanner
         _Stop = True
         pbPing.Visible = False
-        CurrentCount = 0
-        IpRangeStart = String.Empty
 
     End Sub
     ''' <summary>
@@ -202,6 +213,8 @@ Partial Public Class MainForm
                         arpResult = SendARP2(int32, 0, byteAddr, byteAddr.Length)
                         ' Formats as six hex pairs joined by hyphens, e.g. "00-1A-2B-3C-4D-5E".
                         MacSTR = BitConverter.ToString(byteAddr, 0, byteAddr.Length)
+                        ' No ARP answer leaves the bytes empty.
+                        If arpResult <> 0 Then MacSTR = "n.a."
 
                         lvItem.SubItems.Add(MacSTR)
                     Catch ex As SystemException
@@ -344,7 +357,7 @@ Partial Public Class MainForm
                 conn.Close()
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Export", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>

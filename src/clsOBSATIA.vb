@@ -70,6 +70,8 @@ Public Class clsOBSATIA
             allTheStuff.Append("Op. System Paltform " & My.Computer.Info.OSPlatform.ToString & " %0A")
 
             Dim routerIp As IPAddress = clsOBSATIA.GetRouterIpAddress(obsatiaIPCall)
+            ' No answer is reported as no address, as a page without one is.
+            If routerIp Is Nothing Then routerIp = IPAddress.None
             Dim machineIp As IPAddress = Net.Dns.GetHostEntry(Environment.MachineName).AddressList(0)
             If routerIp.Equals(machineIp) Then
                 allTheStuff.Append("Machine is directly connected to the internet%0A")

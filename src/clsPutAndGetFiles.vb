@@ -27,11 +27,13 @@ Public Class clsPutAndGetFiles
     ''' <param name="FileName"></param>
     ''' <remarks></remarks>
     Public Sub PutObjectAsFile(ByVal obj As Object, ByVal FileName As String)
-        On Error Resume Next
         Dim Writer As IFormatter = New Formatters.Binary.BinaryFormatter
         Dim str As Stream = New FileStream(FileName, FileMode.Create, FileAccess.Write, FileShare.None)
-        Writer.Serialize(str, obj)
-        str.Close()
+        Try
+            Writer.Serialize(str, obj)
+        Finally
+            str.Close()
+        End Try
     End Sub
 
 End Class
@@ -48,8 +50,11 @@ Public Class clsSaveAndReadFromHDD
     Public Function GetFileAsObject(ByVal FileName As String) As Object
         Dim Reader As IFormatter = New Formatters.Binary.BinaryFormatter
         Dim str As Stream = New FileStream(FileName, FileMode.Open, FileAccess.Read, FileShare.Read)
-        GetFileAsObject = Reader.Deserialize(str)
-        str.Close()
+        Try
+            GetFileAsObject = Reader.Deserialize(str)
+        Finally
+            str.Close()
+        End Try
     End Function
     ''' <summary>
     ''' writes an Object to a file (path=filename)
@@ -60,8 +65,11 @@ Public Class clsSaveAndReadFromHDD
     Public Sub PutObjectAsFile(ByVal obj As Object, ByVal FileName As String)
         Dim Writer As IFormatter = New Formatters.Binary.BinaryFormatter
         Dim str As Stream = New FileStream(FileName, FileMode.Create, FileAccess.Write, FileShare.None)
-        Writer.Serialize(str, obj)
-        str.Close()
+        Try
+            Writer.Serialize(str, obj)
+        Finally
+            str.Close()
+        End Try
     End Sub
 
 End Class
@@ -78,8 +86,11 @@ Public Class clsWriteReadFromHDD
     Public Function GetFileAsObject(ByVal FileName As String) As Object
         Dim Reader As IFormatter = New Formatters.Binary.BinaryFormatter
         Dim str As Stream = New FileStream(FileName, FileMode.Open, FileAccess.Read, FileShare.Read)
-        GetFileAsObject = Reader.Deserialize(str)
-        str.Close()
+        Try
+            GetFileAsObject = Reader.Deserialize(str)
+        Finally
+            str.Close()
+        End Try
     End Function
     ''' <summary>
     ''' writes an Object to a file (path=filename)
@@ -90,8 +101,11 @@ Public Class clsWriteReadFromHDD
     Public Sub PutObjectAsFile(ByVal obj As Object, ByVal FileName As String)
         Dim Writer As IFormatter = New Formatters.Binary.BinaryFormatter
         Dim str As Stream = New FileStream(FileName, FileMode.Create, FileAccess.Write, FileShare.None)
-        Writer.Serialize(str, obj)
-        str.Close()
+        Try
+            Writer.Serialize(str, obj)
+        Finally
+            str.Close()
+        End Try
     End Sub
 
 End Class

@@ -46,7 +46,7 @@ Public Class frmListAutoAppFW
         Dim App As Object
         Dim lvi As ListViewItem
         Dim colheader As ColumnHeader
-        ' A failure stops the loop silently and keeps the rows already added.
+        ' A failure stops the loop silently, keeps the rows already added and gives False.
         Try
             ' Create the FwMgr object.
             Dim mgr As Object = CreateObject("HNetCfg.FwMgr")
@@ -66,6 +66,7 @@ Public Class frmListAutoAppFW
 
                 Me.ListView1.Items.Add(lvi)
             Next
+            Authorized_Applications = True
         Catch ex As Exception
             'Do nothing
         End Try

@@ -41,6 +41,7 @@ Partial Friend Class MyApplication
         Catch ex As Exception
             Return Nothing
         Finally
+            If reg_strValue IsNot Nothing Then reg_strValue.Close()
             'Close parent tree key. 
             My.Computer.Registry.ClassesRoot.Close()
         End Try
@@ -76,6 +77,7 @@ Partial Friend Class MyApplication
         Catch ex As Exception
             Return Nothing
         Finally
+            If reg_strValue IsNot Nothing Then reg_strValue.Close()
             'Close parent tree key. 
             My.Computer.Registry.CurrentUser.Close()
         End Try
@@ -112,6 +114,7 @@ Partial Friend Class MyApplication
         Catch ex As Exception
             Return Nothing
         Finally
+            If reg_strValue IsNot Nothing Then reg_strValue.Close()
             'Close parent tree key. 
             My.Computer.Registry.LocalMachine.Close()
         End Try

@@ -104,8 +104,13 @@ Public Class AdapterInfoTests
         Loop
         Assert.Equal(all, Rows(frm))
         frm.cbIPEnabled.Checked = True
+        ' Two addresses of one adapter stay apart, and so do their masks.
+        Shell("ip addr add 127.0.0.77/8 dev lo", AppWinStyle.Hide, True)
         frm.btnRefresh.PerformClick()
+        Shell("ip addr del 127.0.0.77/8 dev lo", AppWinStyle.Hide, True)
         Assert.Equal(ipEnabled, Rows(frm))
+        Assert.Equal("127.0.0.1 / 127.0.0.77", Row(frm, "lo").SubItems(2).Text)
+        Assert.Equal("255.0.0.0 / 255.0.0.0", Row(frm, "lo").SubItems(3).Text)
         frm.Close()
     End Sub
 

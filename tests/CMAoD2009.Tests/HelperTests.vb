@@ -81,6 +81,8 @@ Public Class HelperTests
         Dim fileName As String = TempFile()
         Dim kept As New List(Of String) From {"00-0C-29", "Adapter"}
         For Each keeper As Object In New Object() {New clsPutAndGetFiles, New clsSaveAndReadFromHDD, New clsWriteReadFromHDD}
+            ' An object that cannot be written fails the call, and the file is closed again.
+            Assert.ThrowsAny(Of Runtime.Serialization.SerializationException)(Sub() keeper.PutObjectAsFile(New Diagnostics.Stopwatch, fileName))
             keeper.PutObjectAsFile(kept, fileName)
             Assert.Equal(kept, CType(keeper.GetFileAsObject(fileName), List(Of String)))
             File.Delete(fileName)

@@ -28,8 +28,8 @@ Public Class ScanTests
         Assert.True(frm.btnStart.Enabled)
         Dim local As ListViewItem = rows.Single(Function(r) r.Text = "127.0.0.1")
         Assert.Equal("SUCCESS - reply", local.SubItems(1).Text)
-        ' Not in the ARP table: SendARP answers, and leaves the bytes empty.
-        Assert.Equal("00-00-00-00-00-00", local.SubItems(2).Text)
+        ' Not in the ARP table: SendARP gives no answer.
+        Assert.Equal("n.a.", local.SubItems(2).Text)
         Assert.Equal(Net.Dns.GetHostEntry("127.0.0.1").HostName, local.SubItems(3).Text)
         Assert.False(frm.ExportScanListToolStripMenuItem.Enabled)
         frm.ToolStripMenuItem10.PerformClick()
@@ -38,11 +38,14 @@ Public Class ScanTests
     End Sub
 
     <Fact>
-    Public Sub ScanRefusesEmptyLeadingZeroAndTooLargeFields()
-        For Each c As String() In {New String() {"127", "", "0", "Please enter an IP-Address"}, New String() {"127", "010", "0", "Please remove leading 0"}, New String() {"127", "0", "300", "Value > 255"}}
+    Public Sub ScanRefusesEmptyLeadingZeroTooLargeAndNonNumberFields()
+        For Each c As String() In {New String() {"127", "", "0", "Please enter an IP-Address"}, New String() {"127", "010", "0", "Please remove leading 0"}, New String() {"127", "0", "300", "Value > 255"}, _
+                                   New String() {"127", "0", "1a", "Please enter an IP-Address"}, New String() {"127", "0", "0", "Ping Timeout", "40000"}}
             Dim frm As MainForm = ScanForm(c(0), c(1), c(2))
+            If c.Length > 4 Then frm.txtPingTimeOut.Text = c(4)
             Assert.Contains(c(3), Assert.Single(AdapterInfoTests.Messages(Sub() frm.btnStart.PerformClick())))
             Assert.Empty(frm.ListViewPING.Items)
+            Assert.True(frm.btnStart.Enabled And frm.txtPingTimeOut.Enabled)
             frm.Close()
         Next
     End Sub

@@ -65,7 +65,7 @@ Public Class StartTests
     <Fact>
     Public Sub MainWindowOpensFilledAndSavesItsPlaceOnClose()
         Dim key As String = "SOFTWARE\" & Company & "\" & Product & "\MainForm"
-        Registry.LocalMachine.CreateSubKey(key).SetValue("Width", 901)
+        Registry.CurrentUser.CreateSubKey(key).SetValue("Width", 901)
         Dim frm As New MainForm
         frm.Show()
         Application.DoEvents()
@@ -82,6 +82,6 @@ Public Class StartTests
         info.Close()
         frm.btnEnd.PerformClick()
         Assert.True(frm.IsDisposed)
-        Assert.Equal(944, Registry.LocalMachine.OpenSubKey(key).GetValue("Width"))
+        Assert.Equal(944, Registry.CurrentUser.OpenSubKey(key).GetValue("Width"))
     End Sub
 End Class
