@@ -37,9 +37,10 @@ Public Class ConfigTests
     <Fact>
     Public Sub ChosenInterfaceShowsItsAddressesAndCounters()
         Using frm As New MainForm
-            frm.Show()
+            ' Counted from before Load: lo may be the interface that Load already shows.
             Dim lo As NetworkInterface = NetworkInterface.GetAllNetworkInterfaces.First(Function(n) n.Description = "lo")
             Dim sentBefore As Long = lo.GetIPv4Statistics.BytesSent
+            frm.Show()
             frm.networkInterfacesCombo.SelectedIndex = frm.networkInterfacesCombo.Items.IndexOf("lo")
             Dim sentAfter As Long = lo.GetIPv4Statistics.BytesSent
             Dim shown As String() = Rows(frm.addressInfoListView)
