@@ -67,7 +67,7 @@ Public Class CapturedData
         End Try
     End Sub
 
-    Private Sub PictureBox1_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles PictureBoxClose.MouseHover
+    Private Sub PictureBoxClose_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles PictureBoxClose.MouseHover
         Try
             PictureBoxClose.Image = My.Resources.close_sw
         Catch ex As Exception
@@ -108,17 +108,15 @@ Public Class CapturedData
         End Try
     End Sub
 
-    Private Sub Captured_Data_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CapturedData_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
-            Dim port_src, port_dst As clsGetPorts
-            port_dst = New clsGetPorts
-            port_src = New clsGetPorts
-            Dim z As String
-            Dim n As String
-            ' z names the source port and n names the destination port.
-            z = port_dst.IdentPort(cPacket.SourcePort)
-            n = port_dst.IdentPort(cPacket.DestinationPort)
+            Dim port As clsGetPorts
+            port = New clsGetPorts
+            Dim SourcePortName As String
+            Dim DestinationPortName As String
+            SourcePortName = port.IdentPort(cPacket.SourcePort)
+            DestinationPortName = port.IdentPort(cPacket.DestinationPort)
 
             RawText.Text = cPacket.ToString
             lvPacketInformation.Items.Add(New ListViewItem(New String() {"Time", cPacket.Time.ToString}))
@@ -126,11 +124,11 @@ Public Class CapturedData
             lvPacketInformation.Items.Add(" ")
 
             lvPacketInformation.Items.Add(New ListViewItem(New String() {"Source", cPacket.Source}))
-            lvPacketInformation.Items.Add(New ListViewItem(New String() {"Port", z}))
+            lvPacketInformation.Items.Add(New ListViewItem(New String() {"Port", SourcePortName}))
             lvPacketInformation.Items.Add(" ")
 
             lvPacketInformation.Items.Add(New ListViewItem(New String() {"Destination", cPacket.Destination}))
-            lvPacketInformation.Items.Add(New ListViewItem(New String() {"Port", n}))
+            lvPacketInformation.Items.Add(New ListViewItem(New String() {"Port", DestinationPortName}))
             lvPacketInformation.Items.Add(" ")
 
             lvPacketInformation.Items.Add(New ListViewItem(New String() {"Protocol", cPacket.Protocol.ToString}))
@@ -151,13 +149,13 @@ Public Class CapturedData
         End Try
         ' This runs outside the Try, so the columns are still resized when filling the list fails
         ' partway through.
-        AlignColumnslvKeys()
+        AlignColumnslvPacketInformation()
     End Sub
-    Private Sub AlignColumnslvKeys()
-        For Each objListView As ColumnHeader In lvPacketInformation.Columns
-            ' Width -2 sizes each column to fit both its header and its contents; for the last
-            ' column it fills the remaining width.
-            objListView.Width = -2
-        Next objListView
+    Private Sub AlignColumnslvPacketInformation()
+        For Each objColumn As ColumnHeader In lvPacketInformation.Columns
+            ' LVSCW_AUTOSIZE_USEHEADER sizes each column to fit both its header and its contents;
+            ' for the last column it fills the remaining width.
+            objColumn.Width = CMAoD08.ListViewMsg.LVSCW_AUTOSIZE_USEHEADER
+        Next objColumn
     End Sub
 End Class

@@ -165,8 +165,6 @@ Public Class frmIP4Table
         Me.Close()
     End Sub
     Public Function FormatListview() As Boolean
-        Dim MyApi As New CMAoD08.API
-        Dim lvmsg As New CMAoD08.ListViewMsg
         Dim Ctr As Integer
         For Ctr = 0 To ListView1.Columns.Count - 1
             ' Every column from index 0 is sent the same request, with -2 as the width value.

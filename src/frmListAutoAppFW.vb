@@ -5,8 +5,6 @@ Public Class frmListAutoAppFW
     ''' each call adds another full set.
     ''' </summary>
     Public Function listApplicationAuthoriziesed() As Boolean
-        Dim CompL As String = String.Empty
-
         Dim mgr, profile, allApps As Object
         Dim App As Object
         Dim lvi As ListViewItem
@@ -32,8 +30,8 @@ Public Class frmListAutoAppFW
         Next
         Try
             For Each colheader In Me.ListView1.Columns
-                ' Width -2 makes the ListView size each column to fit its header text.
-                colheader.Width = -2
+                ' LVSCW_AUTOSIZE_USEHEADER makes the ListView size each column to fit its header text.
+                colheader.Width = CMAoD08.ListViewMsg.LVSCW_AUTOSIZE_USEHEADER
             Next
         Catch ex As Exception
             'Do nothing
@@ -73,7 +71,7 @@ Public Class frmListAutoAppFW
 
         Try
             For Each colheader In Me.ListView1.Columns
-                colheader.Width = -2
+                colheader.Width = CMAoD08.ListViewMsg.LVSCW_AUTOSIZE_USEHEADER
             Next
         Catch ex As Exception
             'Do nothing
