@@ -170,7 +170,7 @@ Partial Public Class MainForm
             Dim lvItem As ListViewItem
 
             Dim ipaddr As IPAddress
-            Dim int32 As Integer
+            Dim DestIP As Integer
             Dim arpResult As Integer
             Dim straddr As String
             Dim byteAddr() As Byte
@@ -208,9 +208,9 @@ Partial Public Class MainForm
                         ipaddr = IPAddress.Parse(straddr)
                         ' GetAddressBytes returns network byte order, and ToInt32 keeps that byte
                         ' order in memory.
-                        int32 = BitConverter.ToInt32(ipaddr.GetAddressBytes(), 0)
+                        DestIP = BitConverter.ToInt32(ipaddr.GetAddressBytes(), 0)
 
-                        arpResult = SendARP2(int32, 0, byteAddr, byteAddr.Length)
+                        arpResult = SendARP2(DestIP, 0, byteAddr, byteAddr.Length)
                         ' Formats as six hex pairs joined by hyphens, e.g. "00-1A-2B-3C-4D-5E".
                         MacSTR = BitConverter.ToString(byteAddr, 0, byteAddr.Length)
                         ' No ARP answer leaves the bytes empty.
@@ -256,7 +256,7 @@ Partial Public Class MainForm
     End Sub
     Private Sub bgwSCAN_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwSCAN.ProgressChanged
         Try
-            Dim lvItem As New ListViewItem
+            Dim lvItem As ListViewItem
 
             lvItem = CType(e.UserState, ListViewItem)
             Me.pbPing.Value += 1
@@ -309,8 +309,7 @@ Partial Public Class MainForm
                 ' handler ends the export without writing rows.
                 objCmdSelect.CommandText = "CREATE TABLE MAC_Address (IP char(255), reply char(255), MAC char(255), Host char(255))"
                 objCmdSelect.ExecuteNonQuery()
-                Dim a, b, c, d As String
-                Dim HostName As String
+                Dim reply, MAC, Host As String
 
 
                 For Each lvitems As ListViewItem In ListViewPING.Items
@@ -320,15 +319,15 @@ Partial Public Class MainForm
                         ' "-" fills fields with no value. The reply column is set only for hosts
                         ' with no reply. A " " placeholder is not empty, so it is written as a
                         ' space.
-                        a = "-" : b = "-" : d = "-"
-                        If lvitems.SubItems(1).Text.ToString.EndsWith("no reply") = True Then
-                            a = lvitems.SubItems(1).Text.ToString
+                        reply = "-" : MAC = "-" : Host = "-"
+                        If lvitems.SubItems(1).Text.EndsWith("no reply") = True Then
+                            reply = lvitems.SubItems(1).Text
                         Else
-                            If lvitems.SubItems(2).Text.ToString <> "" Then
-                                b = lvitems.SubItems(2).Text.ToString
+                            If lvitems.SubItems(2).Text <> "" Then
+                                MAC = lvitems.SubItems(2).Text
                             End If
-                            If lvitems.SubItems(3).Text.ToString <> "" Then
-                                d = lvitems.SubItems(3).Text.ToString
+                            If lvitems.SubItems(3).Text <> "" Then
+                                Host = lvitems.SubItems(3).Text
                             End If
                         End If
 
@@ -339,9 +338,9 @@ Partial Public Class MainForm
                         ' must match the column list.
                         objCmdSelect.Parameters.Clear()
                         objCmdSelect.Parameters.AddWithValue("@IP", lvitems.Text)
-                        objCmdSelect.Parameters.AddWithValue("@reply", a)
-                        objCmdSelect.Parameters.AddWithValue("@MAC", b)
-                        objCmdSelect.Parameters.AddWithValue("@Host", d)
+                        objCmdSelect.Parameters.AddWithValue("@reply", reply)
+                        objCmdSelect.Parameters.AddWithValue("@MAC", MAC)
+                        objCmdSelect.Parameters.AddWithValue("@Host", Host)
                         objCmdSelect.ExecuteNonQuery()
 
                     Catch ex As Exception
