@@ -194,20 +194,6 @@ Partial Public Class MainForm
             Dim BoxDHCPEnabled, BoxDHCPServer, BoxPrimWINS, BoxSecWINs, BoxDNSServerSearchOrder, BoxTcpWindowSize As String
             Dim BoxDNSEnabledForWINSResolution, BoxDomainDNSRegistrationEnabled, BoxForwardBufferMemory As String
 
-            ' These defaults give each variable a value before its Try block runs.
-            BoxMACAddress = String.Empty
-            BoxIPAddress = String.Empty
-            BoxSubNet = String.Empty
-            BoxGateway = String.Empty
-            BoxDHCPEnabled = String.Empty
-            BoxDHCPServer = String.Empty
-            BoxPrimWINS = String.Empty
-            BoxSecWINs = String.Empty
-            BoxDNSServerSearchOrder = String.Empty
-            BoxTcpWindowSize = String.Empty
-            BoxDNSEnabledForWINSResolution = String.Empty
-            BoxDomainDNSRegistrationEnabled = String.Empty
-            BoxForwardBufferMemory = GetForwardBufferMemory(AdapterTemp)
             Dim newLVI As New ListViewItem(AdapterTemp)
 
             ' Each value has its own Try, so one failing lookup writes "n.a." in its own cell and
@@ -323,7 +309,6 @@ Partial Public Class MainForm
                 Dim BoxDHCPEnabled, BoxDHCPServer, BoxPrimWINS, BoxSecWINs, BoxDNSServerSearchOrder, BoxTcpWindowSize As String
                 Dim BoxDNSEnabledForWINSResolution, BoxDomainDNSRegistrationEnabled, BoxForwardBufferMemory As String
 
-                BoxForwardBufferMemory = GetForwardBufferMemory(AdapterTemp)
                 Dim newLVI As New ListViewItem(AdapterTemp)
 
                 Try

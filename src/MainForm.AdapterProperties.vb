@@ -25,8 +25,6 @@ Partial Public Class MainForm
         Dim adapter_info As String = String.Empty
         Dim caption As String
 
-        mc_instance = New ManagementObject
-
         ' With no scope given, ManagementClass reads the configurations of the local machine.
         mc = New ManagementClass("Win32_NetworkAdapterConfiguration")
         mc_info = mc.GetInstances()

@@ -7,7 +7,7 @@ Partial Public Class MainForm
 #Region "Declarations"
     'Required by the Windows Form Designer
 
-    Public ErrorLogDir As String = System.Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData).ToString + "\" + My.Application.Info.CompanyName + "\" + My.Application.Info.AssemblyName.ToString + "\Logfiles\ErrorLogs"
+    Public ErrorLogDir As String = System.Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + "\" + My.Application.Info.CompanyName + "\" + My.Application.Info.AssemblyName + "\Logfiles\ErrorLogs"
     ''' <summary>
     ''' Field initializers run in declaration order, so ErrorLogDir is already built here; lDir
     ''' keeps this value even if ErrorLogDir is later reassigned.
