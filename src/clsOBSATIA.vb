@@ -30,8 +30,7 @@ Public Class clsOBSATIA
     Public Function readRegOrg() As String
 
         Try
-            Dim regValue As String = CStr(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows NT\CurrentVersion", "RegisteredOrganization", ""))
-            Return regValue
+            Return CStr(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows NT\CurrentVersion", "RegisteredOrganization", ""))
         Catch
             Return "n.a."
         End Try
@@ -41,8 +40,7 @@ Public Class clsOBSATIA
     Public Function readRegOwner() As String
 
         Try
-            Dim regValue As String = CStr(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows NT\CurrentVersion", "RegisteredOwner", ""))
-            Return regValue
+            Return CStr(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows NT\CurrentVersion", "RegisteredOwner", ""))
         Catch
             Return "n.a."
         End Try
@@ -51,11 +49,11 @@ Public Class clsOBSATIA
 
     Public Function pubip() As String
         Try
-            Dim hostName As String = System.Net.Dns.GetHostName().ToString()
+            Dim hostName As String = System.Net.Dns.GetHostName()
             Dim allTheStuff As New System.Text.StringBuilder
             SoftwareName = My.Application.Info.AssemblyName
             SoftwarePath = My.Application.Info.DirectoryPath
-            Computername = My.Computer.Name.ToString
+            Computername = My.Computer.Name
             ComputerIP = System.Net.Dns.GetHostEntry(hostName).AddressList(0).ToString()
             CU = My.User.Name.ToString
             allTheStuff.Append(Now & "%0A")
@@ -81,9 +79,7 @@ Public Class clsOBSATIA
                 allTheStuff.Append("Machine's static IP Address : " & machineIp.ToString & "%0A")
                 allTheStuff.Append("Router's  public IP Address : " & routerIp.ToString & "%0A")
             End If
-            Dim alltheStuffAsString As String = allTheStuff.ToString()
-
-            Return alltheStuffAsString
+            Return allTheStuff.ToString()
 
         Catch ex As Exception
             Return ""
