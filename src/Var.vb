@@ -8,10 +8,8 @@ Imports System.Text
 Imports System.Xml
 
 Public Class clsEncryption
-    Public Shared Function EncryptSHA(ByVal Data As String) As String
+    Public Shared Function EncodeBase64(ByVal Data As String) As String
         Try
-            Dim sha As System.Security.Cryptography.SHA1Managed = New System.Security.Cryptography.SHA1Managed
-            Dim hash As String = Convert.ToBase64String(sha.ComputeHash(Encoding.ASCII.GetBytes(Data)))
             Dim encData_byte() As Byte = System.Text.Encoding.ASCII.GetBytes(Data)
             Dim encodedData As String = Convert.ToBase64String(encData_byte)
             Return encodedData
@@ -19,11 +17,11 @@ Public Class clsEncryption
             Return ex.Message
         End Try
     End Function
-    Public Shared Function DecryptSHA(ByVal Data As String) As String
+    Public Shared Function DecodeBase64(ByVal Data As String) As String
         Try
             Dim todecode_byte() As Byte = Convert.FromBase64String(Trim(Data))
-            Dim encodedData As String = System.Text.Encoding.ASCII.GetString(todecode_byte)
-            Return encodedData
+            Dim decodedData As String = System.Text.Encoding.ASCII.GetString(todecode_byte)
+            Return decodedData
         Catch ex As Exception
             Return ex.Message
         End Try

@@ -68,7 +68,7 @@ Public Class HelperTests
 
     <Fact>
     Public Sub EncodingRoundTripsAndTheKeyFileReadsBack()
-        Assert.Equal("CMAoD 2009", clsEncryption.DecryptSHA(clsEncryption.EncryptSHA("CMAoD 2009")))
+        Assert.Equal("CMAoD 2009", clsEncryption.DecodeBase64(clsEncryption.EncodeBase64("CMAoD 2009")))
         Dim keyFile As String = TempFile()
         Dim mkey As New clsMKey
         mkey.PutKeyObjectAsFile(mkey.KeyMD5("Lizenz 4711"), keyFile)
