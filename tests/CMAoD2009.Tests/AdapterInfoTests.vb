@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Microsoft.Win32
 
-' Adapter-Info tab (jobs 4-9, 11): the adapter list, choosing an adapter, set MAC / restore default,
+' Adapter-Info tab: the adapter list, choosing an adapter, set MAC / restore default,
 ' the information windows and DHCP, through the program's handlers; expected values from this machine.
 Public Class AdapterInfoTests
     Private Const ClassKey As String = "SYSTEM\CurrentControlSet\Control\Class\{4D36E972-E325-11CE-BFC1-08002BE10318}"

@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Net.NetworkInformation
 Imports System.Net.Sockets
 
-' Configuration Information tab (jobs 12, 13): interface details and the public IP query.
+' Configuration Information tab: interface details and the public IP query.
 Public Class ConfigTests
     Private Shared Function FreePort() As Integer
         Dim probe As New TcpListener(IPAddress.Loopback, 0)

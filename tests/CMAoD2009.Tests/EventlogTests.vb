@@ -1,4 +1,4 @@
-' Eventlogs tab (job 21): Mono keeps the logs as folders under MONO_EVENTLOG_TYPE, set here for this
+' Eventlogs tab: Mono keeps the logs as folders under MONO_EVENTLOG_TYPE, set here for this
 ' process before any log is read.
 Public Class EventlogTests
     Private Shared ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "cmaod-eventlogs-" & Guid.NewGuid.ToString)

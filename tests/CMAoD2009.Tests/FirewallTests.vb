@@ -1,6 +1,6 @@
 Imports Microsoft.Win32
 
-' Firewall menu (job 22): the policy as Windows XP kept it in the registry, read through the stand-in.
+' Firewall menu: the policy as Windows XP kept it in the registry, read through the stand-in.
 Public Class FirewallTests
     Private Const Policy As String = "SYSTEM\CurrentControlSet\Services\SharedAccess\Parameters\FirewallPolicy"
 

@@ -2,7 +2,7 @@ Imports System.Linq
 Imports System.Reflection
 Imports Microsoft.Win32
 
-' Jobs 23-30 of JOBS.md: the helper classes that the program offers its callers.
+' The helper classes that the program offers its callers.
 Public Class HelperTests
     Private ReadOnly Program As CMAoD_2009.My.MyApplication = CMAoD_2009.My.MyProject.Application
 

@@ -1,6 +1,6 @@
 Imports System.Data
 
-' Job 16 of JOBS.md: the NIC-Manufacturer tab's table, filled from Databases\Manufacturer.xml and saved there.
+' The NIC-Manufacturer tab's table, filled from Databases\Manufacturer.xml and saved there.
 Public Class ManufacturerTests
 
     ' A copy of the table that the program ships beside itself.

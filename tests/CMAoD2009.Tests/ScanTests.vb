@@ -1,4 +1,4 @@
-' Scan-Network tab (job 14): pings 127.0.0.x only, with MAC (ARP stand-in) and host name.
+' Scan-Network tab: pings 127.0.0.x only, with MAC (ARP stand-in) and host name.
 Public Class ScanTests
     Private Shared Function ScanForm(ByVal ip1 As String, ByVal ip2 As String, ByVal ip3 As String) As MainForm
         Dim frm As New MainForm

@@ -3,7 +3,7 @@ Imports Microsoft.Win32
 ' Forms and Mono's registry are shared by all tests: they run one after another.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' Start (jobs 1-4, 10): licence dialog, host licence registration, activation dialog, main window.
+' Start: licence dialog, host licence registration, activation dialog, main window.
 Public Class StartTests
     Private Const COEML As String = "HKEY_LOCAL_MACHINE\SOFTWARE\LANVITRO IT-Solutions\COEML"
     ' The program's company and product, as its own My.Application.Info gives them.
