@@ -23,7 +23,7 @@ Partial Public Class MainForm
         Try
             myErrorLogstring = New System.Text.StringBuilder
             ' CR LF ends each entry so that every message sits on its own line.
-            myErrorLogstring.Append(ErrorMessage & Chr(13) & Chr(10))
+            myErrorLogstring.Append(ErrorMessage & ControlChars.CrLf)
             ' One file per day, named from the current date as yyyy_MM_dd. Append is True, so
             ' entries accumulate. Encoding.Default is the system ANSI code page.
             My.Computer.FileSystem.WriteAllText(lDir & "\" & Format(Now, "yyyy_MM_dd") & ".log", myErrorLogstring.ToString, True, System.Text.Encoding.Default)

@@ -50,7 +50,7 @@ Partial Public Class MonitorSelectedAdapters
                 If ready.Count > 0 Then
                     Dim length As Integer = ready(0).Receive(Buffer)
                     Dim ihl As Integer = (Buffer(0) And 15) * 4
-                    If Buffer(9) <> 6 OrElse Not mWakePorts.Contains(Buffer(ihl) * 256 + Buffer(ihl + 1)) OrElse Not mWakePorts.Contains(Buffer(ihl + 2) * 256 + Buffer(ihl + 3)) Then Return length
+                    If Buffer(9) <> Protocol.TCP OrElse Not mWakePorts.Contains(Buffer(ihl) * 256 + Buffer(ihl + 1)) OrElse Not mWakePorts.Contains(Buffer(ihl + 2) * 256 + Buffer(ihl + 3)) Then Return length
                 End If
             Loop
         End Function
