@@ -11,8 +11,7 @@ Public Class clsEncryption
     Public Shared Function EncodeBase64(ByVal Data As String) As String
         Try
             Dim encData_byte() As Byte = System.Text.Encoding.ASCII.GetBytes(Data)
-            Dim encodedData As String = Convert.ToBase64String(encData_byte)
-            Return encodedData
+            Return Convert.ToBase64String(encData_byte)
         Catch ex As Exception
             Return ex.Message
         End Try
@@ -20,8 +19,7 @@ Public Class clsEncryption
     Public Shared Function DecodeBase64(ByVal Data As String) As String
         Try
             Dim todecode_byte() As Byte = Convert.FromBase64String(Trim(Data))
-            Dim decodedData As String = System.Text.Encoding.ASCII.GetString(todecode_byte)
-            Return decodedData
+            Return System.Text.Encoding.ASCII.GetString(todecode_byte)
         Catch ex As Exception
             Return ex.Message
         End Try
