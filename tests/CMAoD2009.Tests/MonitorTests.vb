@@ -142,6 +142,12 @@ Public Class MonitorTests
             Assert.Equal(2, File.ReadAllLines(csvFile).Length)
         End Using
         File.Delete(csvFile)
+        ' Saved (as at every End) and read back: the chosen file stays, and so do the port links' defaults.
+        CMAoD_2009.My.MySettings.Default.Save()
+        CMAoD_2009.My.MySettings.Default.Reload()
+        Assert.Equal(csvFile, CMAoD_2009.My.MySettings.Default.csvFile)
+        Assert.Equal("http://www.auditmypc.com/port/tcp-port-", CMAoD_2009.My.MySettings.Default.PortInformation)
+        Assert.Equal("http://www.auditmypc.com/port/udp-port-", CMAoD_2009.My.MySettings.Default.PortInformationUDP)
     End Sub
 
     <Fact>
